@@ -1,0 +1,5 @@
+Partial Class Folder
+    Inherits System.Windows.Forms.UserControl
+
+
+End Class

@@ -1,0 +1,79 @@
+Imports System.IO
+
+Public Class Properties
+    Dim MouseX As Integer
+    Dim MouseY As Integer
+
+    Private Sub OKButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKButton.Click
+        ' Any value other than "Folder" is treated as a file path.
+        If MainForm.FileToBeOperated = "Folder" Then
+            Try
+                Dim NewFolder As New DirectoryInfo(MainForm.FileAddressToBeOperated)
+                ' Clearing every attribute first makes unchecked boxes remove flags. Adding with +
+                ' then acts as a bitwise Or, since each flag is a separate bit added at most once.
+                NewFolder.Attributes = CType(0, FileAttributes)
+                If chbArchive.Checked = True Then NewFolder.Attributes = NewFolder.Attributes + FileAttributes.Archive
+                If chbHidden.Checked = True Then NewFolder.Attributes = NewFolder.Attributes + FileAttributes.Hidden
+                If chbReadOnly.Checked = True Then NewFolder.Attributes = NewFolder.Attributes + FileAttributes.ReadOnly
+                If chbSystem.Checked = True Then NewFolder.Attributes = NewFolder.Attributes + FileAttributes.System
+                NewFolder = Nothing
+            Catch ex As Exception
+
+            End Try
+        Else
+            Try
+                Dim NewFile As New FileInfo(MainForm.FileAddressToBeOperated)
+                NewFile.Attributes = CType(0, FileAttributes)
+                If chbArchive.Checked = True Then NewFile.Attributes = NewFile.Attributes + FileAttributes.Archive
+                If chbHidden.Checked = True Then NewFile.Attributes = NewFile.Attributes + FileAttributes.Hidden
+                If chbReadOnly.Checked = True Then NewFile.Attributes = NewFile.Attributes + FileAttributes.ReadOnly
+                If chbSystem.Checked = True Then NewFile.Attributes = NewFile.Attributes + FileAttributes.System
+                NewFile = Nothing
+            Catch ex As Exception
+
+            End Try
+        End If
+
+        ' Any failure above still reaches here, so the selection is always cleared and the panel
+        ' hidden.
+        MainForm.FileToBeOperated = ""
+        MainForm.FileAddressToBeOperated = ""
+        CancelButton_Click(Nothing, Nothing)
+    End Sub
+
+    Private Sub PropertiesImage_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PropertiesImage.MouseDown
+        MouseX = e.X
+        MouseY = e.Y
+    End Sub
+
+    Private Sub PropertiesImage_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PropertiesImage.MouseMove
+        ' Mouse coordinates are relative to the control, so moving it by the offset keeps the grab
+        ' point under the pointer. Grabbing at (10,5) and moving to (14,5) gives difx -4, so Left
+        ' grows by 4.
+        Dim difx As Integer = MouseX - e.X
+        Dim dify As Integer = MouseY - e.Y
+
+        Me.Left = Me.Left - difx
+        Me.Top = Me.Top - dify
+    End Sub
+
+    Private Sub CancelButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButton.Click
+        ' Hiding also resets every field, so the next open starts blank with all boxes unchecked.
+        Me.Visible = False
+        lblContains.Text = ""
+        lblCreatedDate.Text = ""
+        lblFileName.Text = ""
+        lblLocation.Text = ""
+        lblSize.Text = ""
+        lblSizeOnDisk.Text = ""
+        lblType.Text = ""
+        chbArchive.Checked = False
+        chbHidden.Checked = False
+        chbReadOnly.Checked = False
+        chbSystem.Checked = False
+    End Sub
+
+    Private Sub CloseButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseButton.Click
+        CancelButton_Click(Nothing, Nothing)
+    End Sub
+End Class
