@@ -350,7 +350,7 @@ Public Class Desktop
         ' Writes the shortcut file into the Desktop folder next to the executable. That folder
         ' must exist or the constructor throws, and an existing file with the same name is
         ' overwritten.
-        Dim Shortcut As IO.StreamWriter = New IO.StreamWriter(IO.Path.GetDirectoryName(GetExecutingAssembly.GetName.CodeBase) & "\Desktop\" & MainForm.FileToBeOperated & ".lnk")
+        Dim Shortcut As IO.StreamWriter = New IO.StreamWriter(IO.Path.GetDirectoryName(GetExecutingAssembly.Location) & "\Desktop\" & MainForm.FileToBeOperated & ".lnk")
         ' Shortcut content is the target's length, "#", then the target in quotes. For example,
         ' \Windows\x.exe becomes 14#"\Windows\x.exe".
         Shortcut.WriteLine(MainForm.FileAddressToBeOperated.Length.ToString & "#" & Chr(34) & MainForm.FileAddressToBeOperated & Chr(34))

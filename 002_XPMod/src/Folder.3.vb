@@ -1,7 +1,7 @@
 Partial Public Class Folder
     Inherits System.Windows.Forms.UserControl
 
-    Public WithEvents myPasteOperator As System.ComponentModel.BackgroundWorker
+    Public WithEvents myPasteOperator As New System.ComponentModel.BackgroundWorker
 
     Public Property OpenedLocation() As String
         Get
@@ -77,6 +77,7 @@ Partial Public Class Folder
                                 End If
                                 My.Forms.MainForm.FileAddressToBeOperated = fileInfo.FullName
                                 DisablePaste()
+                                myOpenWith.MyParent = Me
                                 myOpenWith.Visible = True
                                 myOpenWith.Focus()
                                 myOpenWith.BringToFront()
@@ -141,23 +142,23 @@ Partial Public Class Folder
         ViewContextMenu.Show(ViewButton, New Point(0, ViewButton.Height))
     End Sub
 
-    Private Sub mnuDetails_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuDetails.Click
+    Private Sub mnuDetails_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuDetails.Click, mnuShowDetails.Click, mnuViewDetails.Click
         ' Choosing a view also checks the matching default-view option in the settings.
         ContentList.View = View.Details
         My.Forms.MainForm.mySettings.rdbDefaultViewDetails.Checked = True
     End Sub
 
-    Private Sub mnuSmall_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuSmall.Click
+    Private Sub mnuSmall_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuSmall.Click, mnuShowSmall.Click, mnuViewSmallIcon.Click
         ContentList.View = View.SmallIcon
         My.Forms.MainForm.mySettings.rdbDefaultViewSmall.Checked = True
     End Sub
 
-    Private Sub mnuLarge_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuLarge.Click
+    Private Sub mnuLarge_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuLarge.Click, mnuShowLarge.Click, mnuViewLargeIcon.Click
         ContentList.View = View.LargeIcon
         My.Forms.MainForm.mySettings.rdbDefaultViewLarge.Checked = True
     End Sub
 
-    Private Sub mnuOpenWith_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuOpenWith.Click
+    Private Sub mnuOpenWith_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuOpenWith.Click, mnuFileOpenWith.Click
         ' Uses the file list from the last load or activation. If no name matches, the panel opens
         ' on whatever address was stored before.
         For Each fileInfo As IO.FileInfo In My.Forms.MainForm.theFiles
@@ -167,7 +168,7 @@ Partial Public Class Folder
                 Exit For
             End If
         Next
-        ' The panel is given this folder as its parent here. The activation path does not set it.
+        ' The panel is given this folder as its parent, as on the activation path.
         myOpenWith.MyParent = Me
         myOpenWith.Visible = True
         myOpenWith.Focus()
@@ -175,7 +176,7 @@ Partial Public Class Folder
         myOpenWith.OpenLocation()
     End Sub
 
-    Private Sub mnuCopy_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuCopy.Click
+    Private Sub mnuCopy_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuCopy.Click, mnuEditCopy.Click, lblCopy.Click
         ' Only the item name is kept here. Paste Shortcut uses it to name the .lnk file.
         My.Forms.MainForm.FileToBeOperated = ContentList.FocusedItem.Text
         Try
@@ -206,7 +207,7 @@ Partial Public Class Folder
         End Try
     End Sub
 
-    Private Sub mnuCut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuCut.Click
+    Private Sub mnuCut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuCut.Click, mnuEditCut.Click, lblCut.Click
         My.Forms.MainForm.FileToBeOperated = ContentList.FocusedItem.Text
         Try
             ' Same lookup as Copy, with the operation recorded as "Cut".
@@ -233,11 +234,11 @@ Partial Public Class Folder
         End Try
     End Sub
 
-    Private Sub mnuPaste_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuPaste.Click
+    Private Sub mnuPaste_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuPaste.Click, mnuEditPaste.Click, lblPaste.Click
         Paste()
     End Sub
 
-    Private Sub mnuPasteShortcut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuPasteShortcut.Click
+    Private Sub mnuPasteShortcut_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuPasteShortcut.Click, mnuEditPasteShortcut.Click
         Dim writer As New IO.StreamWriter(txtAddress.Text & "\" & My.Forms.MainForm.FileToBeOperated & ".lnk")
         ' Shortcut format is the target length, "#", then the quoted target. For "\Temp\a.txt" the
         ' line is 11#"\Temp\a.txt". The reader in ContentList_ItemActivate skips to the last "#"
@@ -252,7 +253,7 @@ Partial Public Class Folder
         My.Forms.MainForm.OpenFolder(txtAddress.Text, Me, False, False, False)
     End Sub
 
-    Private Sub mnuDelete_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuDelete.Click
+    Private Sub mnuDelete_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuDelete.Click, mnuFileDelete.Click, lblDelete.Click
         If MsgBox("Are you sure you want to delete this file?" & Environment.NewLine & ContentList.FocusedItem.Text, MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "Delete File") = MsgBoxResult.Yes Then
             If ContentList.FocusedItem.ImageIndex = 0 Then
                 For Each folderInfo As IO.DirectoryInfo In My.Forms.MainForm.theFolders
@@ -287,11 +288,11 @@ Partial Public Class Folder
         ValidateMenu()
     End Sub
 
-    Private Sub mnuRefresh_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuRefresh.Click
+    Private Sub mnuRefresh_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuRefresh.Click, mnuEditRefresh.Click
         My.Forms.MainForm.OpenFolder(txtAddress.Text, Me, False, False, False)
     End Sub
 
-    Private Sub mnuRename_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuRename.Click
+    Private Sub mnuRename_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuRename.Click, mnuFileRename.Click
         If ContentList.FocusedItem.ImageIndex = 0 Then
             Try
                 For Each folderInfo As IO.DirectoryInfo In My.Forms.MainForm.theFolders
@@ -331,7 +332,7 @@ Partial Public Class Folder
         My.Forms.MainForm.inpKeyboard.Enabled = True
     End Sub
 
-    Private Sub mnuNewFolder_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuNewFolder.Click
+    Private Sub mnuNewFolder_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuNewFolder.Click, mnuFileNewFolder.Click
         pnlNamePathAction.Visible = True
         cmdRenameOK.Visible = False
         cmdNewDocument.Visible = False
@@ -343,7 +344,7 @@ Partial Public Class Folder
         My.Forms.MainForm.inpKeyboard.Enabled = True
     End Sub
 
-    Private Sub mnuNewTextDocument_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuNewTextDocument.Click
+    Private Sub mnuNewTextDocument_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuNewTextDocument.Click, mnuFileNewText.Click
         ' The target folder and the template path under InstalledDir\Data are stored for the
         ' confirm button to use. The suggested name carries the extension matching the template.
         My.Forms.MainForm.FileAddressToBeOperated = txtAddress.Text
@@ -360,7 +361,7 @@ Partial Public Class Folder
         My.Forms.MainForm.inpKeyboard.Enabled = True
     End Sub
 
-    Private Sub mnuNewDocx_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuNewDocx.Click
+    Private Sub mnuNewDocx_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuNewDocx.Click, mnuFileNewDocx.Click
         My.Forms.MainForm.FileAddressToBeOperated = txtAddress.Text
         ' Same as the text document, with the .docx template.
         My.Forms.MainForm.FileToBeOperated = CStr(SplashForm.mySettingsPath.GetValue("InstalledDir") + "\Data\docx.dat")
@@ -376,7 +377,7 @@ Partial Public Class Folder
         My.Forms.MainForm.inpKeyboard.Enabled = True
     End Sub
 
-    Private Sub mnuNewDoc_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuNewDoc.Click
+    Private Sub mnuNewDoc_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuNewDoc.Click, mnuFileNewDoc.Click
         My.Forms.MainForm.FileAddressToBeOperated = txtAddress.Text
         ' Same pattern, with the .doc template.
         My.Forms.MainForm.FileToBeOperated = CStr(SplashForm.mySettingsPath.GetValue("InstalledDir") + "\Data\doc.dat")
@@ -392,7 +393,7 @@ Partial Public Class Folder
         My.Forms.MainForm.inpKeyboard.Enabled = True
     End Sub
 
-    Private Sub mnuNewXlsx_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuNewXlsx.Click
+    Private Sub mnuNewXlsx_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuNewXlsx.Click, mnuFileNewXlsx.Click
         My.Forms.MainForm.FileAddressToBeOperated = txtAddress.Text
         ' Same pattern, with the .xlsx template.
         My.Forms.MainForm.FileToBeOperated = CStr(SplashForm.mySettingsPath.GetValue("InstalledDir") + "\Data\xlsx.dat")
@@ -408,7 +409,7 @@ Partial Public Class Folder
         My.Forms.MainForm.inpKeyboard.Enabled = True
     End Sub
 
-    Private Sub mnuNewXls_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuNewXls.Click
+    Private Sub mnuNewXls_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuNewXls.Click, mnuFileNewXls.Click
         My.Forms.MainForm.FileAddressToBeOperated = txtAddress.Text
         ' Same pattern, with the .xls template.
         My.Forms.MainForm.FileToBeOperated = CStr(SplashForm.mySettingsPath.GetValue("InstalledDir") + "\Data\xls.dat")

@@ -82,10 +82,9 @@ Partial Public Class Folder
     ''' </summary>
     Private MouseX, MouseY As Integer
     ''' <summary>
-    ''' Declared without New, so both lists are Nothing until something assigns them. Any use before
-    ''' then throws NullReferenceException.
+    ''' Created with the window, so OpenFolder can use them from the first opening on.
     ''' </summary>
-    Public History, Future As ArrayList
+    Public History As New ArrayList, Future As New ArrayList
     ''' <summary>
     ''' The underscore keeps this field apart from the inherited Location property. VB names are
     ''' case-insensitive, so a field named Location would shadow that property. Typed as Object, so

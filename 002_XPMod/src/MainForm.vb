@@ -281,6 +281,10 @@ Public Class MainForm
 
     Public Sub OpenFolder(ByVal PathToBeOpened As String, ByVal WindowName As Folder, Optional ByVal Back As Boolean = False, Optional ByVal Forward As Boolean = False, Optional ByVal Up As Boolean = False)
 
+        ' Paths read back from the file system may use "/"; the address, title and Up work on the
+        ' device's "\".
+        PathToBeOpened = PathToBeOpened.Replace("/", "\")
+
         ' Passing the same reference as Folder1 means "use the first window whose taskbar button
         ' is hidden." With all three buttons shown, nothing is opened.
         If WindowName Is Folder1 Then
@@ -695,10 +699,10 @@ Public Class MainForm
 
     Public Sub AddShortcutsToDesktop()
         'check if the desktop folder exists, if not, create
-        If Not Directory.Exists(Path.GetDirectoryName(Assembly.GetExecutingAssembly.GetName.CodeBase) + "\Desktop") Then
-            Directory.CreateDirectory(Path.GetDirectoryName(Assembly.GetExecutingAssembly.GetName.CodeBase) + "\Desktop")
+        If Not Directory.Exists(Path.GetDirectoryName(Assembly.GetExecutingAssembly.Location) + "\Desktop") Then
+            Directory.CreateDirectory(Path.GetDirectoryName(Assembly.GetExecutingAssembly.Location) + "\Desktop")
         End If
-        Dim DesktopShortcuts() As FileInfo = New System.IO.DirectoryInfo(Path.GetDirectoryName(Assembly.GetExecutingAssembly.GetName.CodeBase) + "\Desktop").GetFiles()
+        Dim DesktopShortcuts() As FileInfo = New System.IO.DirectoryInfo(Path.GetDirectoryName(Assembly.GetExecutingAssembly.Location) + "\Desktop").GetFiles()
         Dim tmpobj As DesktopIcon
         Dim Position As String
         For Each theFile In DesktopShortcuts
@@ -733,7 +737,7 @@ Public Class MainForm
     ''' Built-in icons without an entry go to 0,0.
     ''' </summary>
     Public Sub RearrangeShortcutsOnDesktop()
-        Dim DesktopShortcuts() As FileInfo = New System.IO.DirectoryInfo(Path.GetDirectoryName(Assembly.GetExecutingAssembly.GetName.CodeBase) + "\Desktop").GetFiles()
+        Dim DesktopShortcuts() As FileInfo = New System.IO.DirectoryInfo(Path.GetDirectoryName(Assembly.GetExecutingAssembly.Location) + "\Desktop").GetFiles()
         Dim Position As String
         For Each tmpobj As DesktopIcon In myDesktop.ShorcutIcons
             Position = myDesktop.IconPosition.GetValue(tmpobj.Label, myDesktop.MouseX.ToString + "," + myDesktop.MouseY.ToString)

@@ -50,9 +50,9 @@ Public Class MyComputer
             If TestColor = MainForm.myTaskBar.TaskTitle1.BackColor Then
                 MainForm.myTaskBar.TaskButton1_Click(Nothing, Nothing)
             ElseIf TestColor = MainForm.myTaskBar.TaskTitle2.BackColor Then
-                MainForm.myTaskBar.TaskButton1_Click(Nothing, Nothing)
+                MainForm.myTaskBar.TaskButton2_Click(Nothing, Nothing)
             ElseIf TestColor = MainForm.myTaskBar.TaskTitle3.BackColor Then
-                MainForm.myTaskBar.TaskButton1_Click(Nothing, Nothing)
+                MainForm.myTaskBar.TaskButton3_Click(Nothing, Nothing)
             End If
         Else
             ' Any other tap clears the icon selection and closes the start menu.

@@ -118,7 +118,8 @@ Abra:
     End Sub
 
     Sub OpenLocation(ByVal FolderName As String)
-        CurrentDirectory = FolderName
+        ' Paths read back from the file system may use "/"; ".." trims at the device's "\".
+        CurrentDirectory = FolderName.Replace("/", "\")
         ' These arrays must stay in step with the list, because activation looks names up in them.
         theFolders = New System.IO.DirectoryInfo(FolderName).GetDirectories()
         theFiles = New System.IO.DirectoryInfo(FolderName).GetFiles()

@@ -133,7 +133,7 @@ Public Class Settings
         End If
 
         'Fill installed directory to registry
-        Dim assemblyPath As String = System.IO.Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly().GetName().CodeBase)
+        Dim assemblyPath As String = System.IO.Path.GetDirectoryName(Reflection.Assembly.GetExecutingAssembly().Location)
         Try
             ' InstalledDir is rewritten on every load. chkStartup_Click builds the copy source
             ' from it.

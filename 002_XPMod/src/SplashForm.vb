@@ -71,7 +71,7 @@ Public Class SplashForm
             lblCompanyName.BringToFront()
             TimerSplash.Interval = 3000
             Try
-                WindowsSound.SoundLocation = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase) + "\Sounds\Startup.bik"
+                WindowsSound.SoundLocation = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location) + "\Sounds\Startup.bik"
                 ' Sound failures are ignored so the logon stage still runs.
                 WindowsSound.Play()
             Catch ex As Exception

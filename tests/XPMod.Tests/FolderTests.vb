@@ -1,0 +1,299 @@
+''' <summary>
+''' The folder window (jobs 9 and 12 to 16), driven through MainForm.OpenFolder and its handlers.
+''' </summary>
+Public Class FolderTests
+
+    Private Shared Function Names(ByVal window As XP_Mod.Folder) As String()
+        Return window.ContentList.Items.Cast(Of ListViewItem).Select(Function(item) item.Text).ToArray()
+    End Function
+
+    Private Shared Sub Focus(ByVal window As XP_Mod.Folder, ByVal name As String)
+        Dim item As ListViewItem = window.ContentList.Items.Cast(Of ListViewItem).First(Function(i) i.Text = name)
+        item.Focused = True
+        item.Selected = True
+    End Sub
+
+    Private Shared Sub Activate(ByVal window As XP_Mod.Folder, ByVal name As String)
+        Focus(window, name)
+        Raise(window.ContentList, "OnItemActivate", EventArgs.Empty)
+    End Sub
+
+    <Fact>
+    Public Sub BrowsesSortedWithSizesAndIconsThenGoesBackForwardUpAndToATypedAddress()
+        Dim root As String = NewFolder()
+        Directory.CreateDirectory(root & "/b")
+        Directory.CreateDirectory(root & "/a/inner")
+        File.WriteAllText(root & "/z.txt", "12345")
+        File.WriteAllBytes(root & "/y.exe", New Byte(2047) {})
+        OnUiThread(
+            Sub()
+                Dim main As XP_Mod.MainForm = StartMainForm()
+                Dim window As XP_Mod.Folder = main.myFolder1
+                main.OpenFolder(root, main.Folder1)
+                Assert.True(window.Visible)
+                Assert.Equal({"a", "b", "y.exe", "z.txt"}, Names(window))
+                Assert.Equal({"", "", "2K", "5B"}, window.ContentList.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).ToArray())
+                Assert.Equal({0, 0, 2, 9}, window.ContentList.Items.Cast(Of ListViewItem).Select(Function(i) i.ImageIndex).ToArray())
+                Assert.Equal(Path.GetFileName(root), window.lblTitle.Text)
+                Assert.Equal(Path.GetFileName(root), main.myTaskBar.TaskTitle1.Text)
+
+                Activate(window, "a")
+                Assert.Equal({"inner"}, Names(window))
+                Tap(window.BackButton)
+                Assert.Equal({"a", "b", "y.exe", "z.txt"}, Names(window))
+                Assert.True(window.ForwardButton.Visible)
+                Tap(window.ForwardButton)
+                Assert.Equal({"inner"}, Names(window))
+                Assert.False(window.ForwardButton.Visible)
+
+                Tap(window.UpButton)
+                Assert.Equal({"a", "b", "y.exe", "z.txt"}, Names(window))
+                Assert.False(window.BackButton.Visible)
+
+                window.txtAddress.Text = root & "/b"
+                Tap(window.GoButton)
+                Assert.Empty(Names(window))
+                Assert.Equal("b", window.lblTitle.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ViewsCommandsSetTheViewAndTheDefaultView()
+        OnUiThread(
+            Sub()
+                Dim main As XP_Mod.MainForm = StartMainForm()
+                Dim window As XP_Mod.Folder = main.myFolder1
+                main.OpenFolder(NewFolder(), window)
+                window.mnuShowSmall.PerformClick()
+                Assert.Equal(View.SmallIcon, window.ContentList.View)
+                Assert.True(main.mySettings.rdbDefaultViewSmall.Checked)
+                window.mnuViewLargeIcon.PerformClick()
+                Assert.Equal(View.LargeIcon, window.ContentList.View)
+                window.mnuDetails.PerformClick()
+                Assert.Equal(View.Details, window.ContentList.View)
+                main.OpenFolder(NewFolder(), window)
+                Assert.Equal(View.Details, window.ContentList.View)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ActivatingAFileStartsItFollowsShortcutsAndOpensOpenWithOtherwise()
+        Dim root As String = NewFolder()
+        Dim program As String = NewProgram(root & "/prog.exe")
+        Directory.CreateDirectory(root & "/target/inside")
+        WriteShortcut(root & "/folder.lnk", root & "/target")
+        WriteShortcut(root & "/dead.lnk", root & "/gone")
+        File.WriteAllText(root & "/note.txt", "")
+        OnUiThread(
+            Sub()
+                Dim main As XP_Mod.MainForm = StartMainForm()
+                Dim window As XP_Mod.Folder = main.myFolder1
+                main.OpenFolder(root, window)
+                Activate(window, "prog.exe")
+                AssertStarted("prog.exe")
+                Assert.False(window.myOpenWith.Visible)
+
+                Activate(window, "note.txt")
+                Assert.True(window.myOpenWith.Visible)
+                Assert.Equal(root & "/note.txt", main.FileAddressToBeOperated)
+                Assert.Contains("iexplore.exe", window.myOpenWith.OpenWithFileContentList.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+
+                Assert.Empty(Answering("OK", Sub() Activate(window, "folder.lnk")))
+                Assert.Equal({"inside"}, Names(window))
+
+                main.OpenFolder(root, window)
+                Assert.Equal({"Dead shortcut!"}, Answering("OK", Sub() Activate(window, "dead.lnk")))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CopiesAFolderIntoAnotherWindowAndCutsAFile()
+        Dim source As String = NewFolder()
+        Dim target As String = NewFolder()
+        Directory.CreateDirectory(source & "/docs/deep")
+        File.WriteAllText(source & "/docs/deep/n.txt", "n")
+        File.WriteAllText(source & "/f.txt", "f")
+        OnUiThread(
+            Sub()
+                Dim main As XP_Mod.MainForm = StartMainForm()
+                main.OpenFolder(source, main.myFolder1)
+                main.OpenFolder(target, main.myFolder2)
+                Focus(main.myFolder1, "docs")
+                main.myFolder1.mnuCopy.PerformClick()
+                main.myFolder2.ValidateMenu()
+                Assert.True(main.myFolder2.mnuPaste.Enabled)
+                main.myFolder2.mnuEditPaste.PerformClick()
+                Assert.True(main.myFolder2.CopyingDialog.Visible)
+                PumpUntil(Function() Not main.myFolder2.CopyingDialog.Visible)
+                Assert.Equal("n", File.ReadAllText(target & "/docs/deep/n.txt"))
+                Assert.True(Directory.Exists(source & "/docs"))
+                Assert.Equal({"docs"}, Names(main.myFolder2))
+
+                main.OpenFolder(source, main.myFolder1)
+                Focus(main.myFolder1, "f.txt")
+                Tap(main.myFolder1.lblCut)
+                Tap(main.myFolder2.lblPaste)
+                PumpUntil(Function() Not main.myFolder2.CopyingDialog.Visible)
+                Assert.False(File.Exists(source & "/f.txt"), "cut")
+                Assert.Equal("f", File.ReadAllText(target & "/f.txt"))
+                main.myFolder2.ValidateMenu()
+                Assert.False(main.myFolder2.mnuPaste.Enabled)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PasteAsksBeforeReplacingAnExistingName()
+        Dim source As String = NewFolder()
+        Dim target As String = NewFolder()
+        File.WriteAllText(source & "/same.txt", "new")
+        File.WriteAllText(target & "/same.txt", "old")
+        OnUiThread(
+            Sub()
+                Dim main As XP_Mod.MainForm = StartMainForm()
+                main.OpenFolder(source, main.myFolder1)
+                Focus(main.myFolder1, "same.txt")
+                main.myFolder1.mnuCopy.PerformClick()
+                main.OpenFolder(target, main.myFolder1)
+                Assert.Single(Answering("No", AddressOf main.myFolder1.Paste))
+                Assert.False(main.myFolder1.CopyingDialog.Visible)
+                Assert.Equal("old", File.ReadAllText(target & "/same.txt"))
+                Assert.Single(Answering("Yes", AddressOf main.myFolder1.Paste))
+                PumpUntil(Function() Not main.myFolder1.CopyingDialog.Visible)
+                Assert.Equal("new", File.ReadAllText(target & "/same.txt"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub MenusOfferOnlyTheCommandsThatFitAndPasteShortcutWritesALink()
+        Dim root As String = NewFolder()
+        Directory.CreateDirectory(root & "/sub")
+        File.WriteAllText(root & "/a.txt", "")
+        OnUiThread(
+            Sub()
+                Dim main As XP_Mod.MainForm = StartMainForm()
+                Dim window As XP_Mod.Folder = main.myFolder1
+                main.OpenFolder(root, window)
+                window.DisablePaste()
+                window.ValidateMenu()
+                Assert.False(window.mnuCopy.Enabled Or window.lblDelete.Enabled Or window.mnuOpenWith.Enabled Or window.mnuPaste.Enabled)
+                Focus(window, "sub")
+                window.ValidateMenu()
+                Assert.True(window.mnuCopy.Enabled And window.mnuFileRename.Enabled And window.mnuProperties.Enabled)
+                Assert.False(window.mnuOpenWith.Enabled)
+                Focus(window, "a.txt")
+                window.mnuEditCopy.PerformClick()
+                window.ValidateMenu()
+                Assert.True(window.mnuFileOpenWith.Enabled And window.mnuPasteShortcut.Enabled And window.lblPaste.Enabled And main.myDesktop.mnuPasteShortcut.Enabled)
+                window.mnuEditPasteShortcut.PerformClick()
+                Assert.Equal((root & "/a.txt").Length & "#""" & root & "/a.txt""", File.ReadAllLines(root & "/a.txt.lnk")(0))
+                Focus(window, "a.txt")
+                window.mnuRename.PerformClick()
+                window.ValidateMenu()
+                Assert.False(window.mnuEditPaste.Enabled)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DeleteAsksThenRemovesTheFolderWithItsContents()
+        Dim root As String = NewFolder()
+        Directory.CreateDirectory(root & "/full/inner")
+        File.WriteAllText(root & "/full/inner/x.txt", "x")
+        OnUiThread(
+            Sub()
+                Dim main As XP_Mod.MainForm = StartMainForm()
+                main.OpenFolder(root, main.myFolder1)
+                Focus(main.myFolder1, "full")
+                Assert.Single(Answering("No", AddressOf main.myFolder1.mnuFileDelete.PerformClick))
+                Assert.True(Directory.Exists(root & "/full"))
+                Assert.Single(Answering("Yes", AddressOf main.myFolder1.mnuFileDelete.PerformClick))
+                Assert.False(Directory.Exists(root & "/full"))
+                Assert.Empty(Names(main.myFolder1))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RenameOpensTheNamePanelWithTheNameSelectedAndOkRenames()
+        Dim root As String = NewFolder()
+        File.WriteAllText(root & "/old.txt", "x")
+        OnUiThread(
+            Sub()
+                Dim main As XP_Mod.MainForm = StartMainForm()
+                Dim window As XP_Mod.Folder = main.myFolder1
+                main.OpenFolder(root, window)
+                Focus(window, "old.txt")
+                window.mnuFileRename.PerformClick()
+                Assert.True(window.pnlNamePathAction.Visible And window.cmdRenameOK.Visible)
+                Assert.Equal("old.txt", window.txtNamePath.SelectedText)
+                Assert.True(main.inpKeyboard.Enabled)
+                window.txtNamePath.Text = "new.txt"
+                window.cmdRenameOK.PerformClick()
+                Assert.False(window.pnlNamePathAction.Visible)
+                Assert.Equal({"new.txt"}, Names(window))
+                Assert.Equal("x", File.ReadAllText(root & "/new.txt"))
+
+                Focus(window, "new.txt")
+                window.mnuRename.PerformClick()
+                window.cmdCancel.PerformClick()
+                Assert.False(window.pnlNamePathAction.Visible)
+                Assert.Equal({"new.txt"}, Names(window))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NewMakesAFolderAndEachKindOfDocumentFromItsTemplate()
+        Dim root As String = NewFolder()
+        OnUiThread(
+            Sub()
+                Dim main As XP_Mod.MainForm = StartMainForm()
+                Dim window As XP_Mod.Folder = main.myFolder1
+                main.OpenFolder(root, window)
+                window.mnuFileNewFolder.PerformClick()
+                Assert.Equal("New Folder", window.txtNamePath.Text)
+                window.cmdNewFolderOK.PerformClick()
+                Assert.True(Directory.Exists(root & "/New Folder"))
+                Dim commands() As MenuItem = {window.mnuNewTextDocument, window.mnuNewDocx, window.mnuFileNewDoc, window.mnuFileNewXlsx, window.mnuNewXls}
+                Dim templates() As String = {"txt", "docx", "doc", "xlsx", "xls"}
+                For i As Integer = 0 To commands.Length - 1
+                    commands(i).PerformClick()
+                    Dim name As String = window.txtNamePath.Text
+                    Assert.EndsWith("." & templates(i), name)
+                    window.cmdNewDocument.PerformClick()
+                    Assert.Equal(File.ReadAllBytes(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data", templates(i) & ".dat")), File.ReadAllBytes(root & "/" & name))
+                Next
+                Assert.Equal(6, Names(window).Length)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PropertiesShowTheItemAndOkWritesTheAttributes()
+        Dim root As String = NewFolder()
+        File.WriteAllText(root & "/five.txt", "12345")
+        Directory.CreateDirectory(root & "/box/in")
+        File.WriteAllText(root & "/box/in/a.txt", "abc")
+        OnUiThread(
+            Sub()
+                Dim main As XP_Mod.MainForm = StartMainForm()
+                Dim window As XP_Mod.Folder = main.myFolder1
+                Dim panel As XP_Mod.Properties = window.myProperties
+                main.OpenFolder(root, window)
+                Focus(window, "five.txt")
+                window.mnuProperties.PerformClick()
+                Assert.True(panel.Visible)
+                Assert.Equal({"five.txt", "TXT File", root, "5 bytes", "4,096 bytes"}, {panel.lblFileName.Text, panel.lblType.Text, panel.lblLocation.Text, panel.lblSize.Text, panel.lblSizeOnDisk.Text})
+                Assert.False(panel.chbReadOnly.Checked)
+                panel.chbReadOnly.Checked = True
+                Tap(panel.OKButton)
+                Assert.False(panel.Visible)
+                Assert.True(New FileInfo(root & "/five.txt").IsReadOnly)
+
+                Focus(window, "box")
+                window.mnuFileProperties.PerformClick()
+                Assert.Equal("Folder", main.FileToBeOperated)
+                Assert.Equal({"File Folder", "3 bytes", "1 Files, 1 Folders"}, {panel.lblType.Text, panel.lblSize.Text, panel.lblContains.Text})
+                Tap(panel.CancelButton)
+                Assert.False(panel.Visible)
+                Assert.Equal("", panel.lblFileName.Text)
+            End Sub)
+    End Sub
+
+End Class
