@@ -32,7 +32,7 @@ if [ -n "$1" ]; then
     key "$HKCU/software/caltetec/xp modification for pocket pcs" "InstalledDir" "$(cd "$1" && pwd)"
 fi
 
-mkdir -p "/windows/start menu/programs/games" "/windows/startup" "/My Documents" "/Storage Card"
+mkdir -p "/windows/start menu/programs/games" "/windows/startup" "/My Documents" "/Storage Card/My Documents"
 for program in iexplore.exe wmplayer.lnk; do
     if [ ! -f "/windows/$program" ]; then
         cat > "/windows/$program" <<EOF

@@ -3,21 +3,6 @@
 ''' </summary>
 Public Class FolderTests
 
-    Private Shared Function Names(ByVal window As XP_Mod.Folder) As String()
-        Return window.ContentList.Items.Cast(Of ListViewItem).Select(Function(item) item.Text).ToArray()
-    End Function
-
-    Private Shared Sub Focus(ByVal window As XP_Mod.Folder, ByVal name As String)
-        Dim item As ListViewItem = window.ContentList.Items.Cast(Of ListViewItem).First(Function(i) i.Text = name)
-        item.Focused = True
-        item.Selected = True
-    End Sub
-
-    Private Shared Sub Activate(ByVal window As XP_Mod.Folder, ByVal name As String)
-        Focus(window, name)
-        Raise(window.ContentList, "OnItemActivate", EventArgs.Empty)
-    End Sub
-
     <Fact>
     Public Sub BrowsesSortedWithSizesAndIconsThenGoesBackForwardUpAndToATypedAddress()
         Dim root As String = NewFolder()
@@ -31,28 +16,28 @@ Public Class FolderTests
                 Dim window As XP_Mod.Folder = main.myFolder1
                 main.OpenFolder(root, main.Folder1)
                 Assert.True(window.Visible)
-                Assert.Equal({"a", "b", "y.exe", "z.txt"}, Names(window))
+                Assert.Equal({"a", "b", "y.exe", "z.txt"}, Names(window.ContentList))
                 Assert.Equal({"", "", "2K", "5B"}, window.ContentList.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).ToArray())
                 Assert.Equal({0, 0, 2, 9}, window.ContentList.Items.Cast(Of ListViewItem).Select(Function(i) i.ImageIndex).ToArray())
                 Assert.Equal(Path.GetFileName(root), window.lblTitle.Text)
                 Assert.Equal(Path.GetFileName(root), main.myTaskBar.TaskTitle1.Text)
 
-                Activate(window, "a")
-                Assert.Equal({"inner"}, Names(window))
+                Activate(window.ContentList, "a")
+                Assert.Equal({"inner"}, Names(window.ContentList))
                 Tap(window.BackButton)
-                Assert.Equal({"a", "b", "y.exe", "z.txt"}, Names(window))
+                Assert.Equal({"a", "b", "y.exe", "z.txt"}, Names(window.ContentList))
                 Assert.True(window.ForwardButton.Visible)
                 Tap(window.ForwardButton)
-                Assert.Equal({"inner"}, Names(window))
+                Assert.Equal({"inner"}, Names(window.ContentList))
                 Assert.False(window.ForwardButton.Visible)
 
                 Tap(window.UpButton)
-                Assert.Equal({"a", "b", "y.exe", "z.txt"}, Names(window))
+                Assert.Equal({"a", "b", "y.exe", "z.txt"}, Names(window.ContentList))
                 Assert.False(window.BackButton.Visible)
 
                 window.txtAddress.Text = root & "/b"
                 Tap(window.GoButton)
-                Assert.Empty(Names(window))
+                Assert.Empty(Names(window.ContentList))
                 Assert.Equal("b", window.lblTitle.Text)
             End Sub)
     End Sub
@@ -89,20 +74,20 @@ Public Class FolderTests
                 Dim main As XP_Mod.MainForm = StartMainForm()
                 Dim window As XP_Mod.Folder = main.myFolder1
                 main.OpenFolder(root, window)
-                Activate(window, "prog.exe")
+                Activate(window.ContentList, "prog.exe")
                 AssertStarted("prog.exe")
                 Assert.False(window.myOpenWith.Visible)
 
-                Activate(window, "note.txt")
+                Activate(window.ContentList, "note.txt")
                 Assert.True(window.myOpenWith.Visible)
                 Assert.Equal(root & "/note.txt", main.FileAddressToBeOperated)
                 Assert.Contains("iexplore.exe", window.myOpenWith.OpenWithFileContentList.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
 
-                Assert.Empty(Answering("OK", Sub() Activate(window, "folder.lnk")))
-                Assert.Equal({"inside"}, Names(window))
+                Assert.Empty(Answering("OK", Sub() Activate(window.ContentList, "folder.lnk")))
+                Assert.Equal({"inside"}, Names(window.ContentList))
 
                 main.OpenFolder(root, window)
-                Assert.Equal({"Dead shortcut!"}, Answering("OK", Sub() Activate(window, "dead.lnk")))
+                Assert.Equal({"Dead shortcut!"}, Answering("OK", Sub() Activate(window.ContentList, "dead.lnk")))
             End Sub)
     End Sub
 
@@ -118,7 +103,7 @@ Public Class FolderTests
                 Dim main As XP_Mod.MainForm = StartMainForm()
                 main.OpenFolder(source, main.myFolder1)
                 main.OpenFolder(target, main.myFolder2)
-                Focus(main.myFolder1, "docs")
+                Focus(main.myFolder1.ContentList, "docs")
                 main.myFolder1.mnuCopy.PerformClick()
                 main.myFolder2.ValidateMenu()
                 Assert.True(main.myFolder2.mnuPaste.Enabled)
@@ -127,10 +112,10 @@ Public Class FolderTests
                 PumpUntil(Function() Not main.myFolder2.CopyingDialog.Visible)
                 Assert.Equal("n", File.ReadAllText(target & "/docs/deep/n.txt"))
                 Assert.True(Directory.Exists(source & "/docs"))
-                Assert.Equal({"docs"}, Names(main.myFolder2))
+                Assert.Equal({"docs"}, Names(main.myFolder2.ContentList))
 
                 main.OpenFolder(source, main.myFolder1)
-                Focus(main.myFolder1, "f.txt")
+                Focus(main.myFolder1.ContentList, "f.txt")
                 Tap(main.myFolder1.lblCut)
                 Tap(main.myFolder2.lblPaste)
                 PumpUntil(Function() Not main.myFolder2.CopyingDialog.Visible)
@@ -151,7 +136,7 @@ Public Class FolderTests
             Sub()
                 Dim main As XP_Mod.MainForm = StartMainForm()
                 main.OpenFolder(source, main.myFolder1)
-                Focus(main.myFolder1, "same.txt")
+                Focus(main.myFolder1.ContentList, "same.txt")
                 main.myFolder1.mnuCopy.PerformClick()
                 main.OpenFolder(target, main.myFolder1)
                 Assert.Single(Answering("No", AddressOf main.myFolder1.Paste))
@@ -176,17 +161,17 @@ Public Class FolderTests
                 window.DisablePaste()
                 window.ValidateMenu()
                 Assert.False(window.mnuCopy.Enabled Or window.lblDelete.Enabled Or window.mnuOpenWith.Enabled Or window.mnuPaste.Enabled)
-                Focus(window, "sub")
+                Focus(window.ContentList, "sub")
                 window.ValidateMenu()
                 Assert.True(window.mnuCopy.Enabled And window.mnuFileRename.Enabled And window.mnuProperties.Enabled)
                 Assert.False(window.mnuOpenWith.Enabled)
-                Focus(window, "a.txt")
+                Focus(window.ContentList, "a.txt")
                 window.mnuEditCopy.PerformClick()
                 window.ValidateMenu()
                 Assert.True(window.mnuFileOpenWith.Enabled And window.mnuPasteShortcut.Enabled And window.lblPaste.Enabled And main.myDesktop.mnuPasteShortcut.Enabled)
                 window.mnuEditPasteShortcut.PerformClick()
                 Assert.Equal((root & "/a.txt").Length & "#""" & root & "/a.txt""", File.ReadAllLines(root & "/a.txt.lnk")(0))
-                Focus(window, "a.txt")
+                Focus(window.ContentList, "a.txt")
                 window.mnuRename.PerformClick()
                 window.ValidateMenu()
                 Assert.False(window.mnuEditPaste.Enabled)
@@ -202,12 +187,12 @@ Public Class FolderTests
             Sub()
                 Dim main As XP_Mod.MainForm = StartMainForm()
                 main.OpenFolder(root, main.myFolder1)
-                Focus(main.myFolder1, "full")
+                Focus(main.myFolder1.ContentList, "full")
                 Assert.Single(Answering("No", AddressOf main.myFolder1.mnuFileDelete.PerformClick))
                 Assert.True(Directory.Exists(root & "/full"))
                 Assert.Single(Answering("Yes", AddressOf main.myFolder1.mnuFileDelete.PerformClick))
                 Assert.False(Directory.Exists(root & "/full"))
-                Assert.Empty(Names(main.myFolder1))
+                Assert.Empty(Names(main.myFolder1.ContentList))
             End Sub)
     End Sub
 
@@ -220,7 +205,7 @@ Public Class FolderTests
                 Dim main As XP_Mod.MainForm = StartMainForm()
                 Dim window As XP_Mod.Folder = main.myFolder1
                 main.OpenFolder(root, window)
-                Focus(window, "old.txt")
+                Focus(window.ContentList, "old.txt")
                 window.mnuFileRename.PerformClick()
                 Assert.True(window.pnlNamePathAction.Visible And window.cmdRenameOK.Visible)
                 Assert.Equal("old.txt", window.txtNamePath.SelectedText)
@@ -228,14 +213,14 @@ Public Class FolderTests
                 window.txtNamePath.Text = "new.txt"
                 window.cmdRenameOK.PerformClick()
                 Assert.False(window.pnlNamePathAction.Visible)
-                Assert.Equal({"new.txt"}, Names(window))
+                Assert.Equal({"new.txt"}, Names(window.ContentList))
                 Assert.Equal("x", File.ReadAllText(root & "/new.txt"))
 
-                Focus(window, "new.txt")
+                Focus(window.ContentList, "new.txt")
                 window.mnuRename.PerformClick()
                 window.cmdCancel.PerformClick()
                 Assert.False(window.pnlNamePathAction.Visible)
-                Assert.Equal({"new.txt"}, Names(window))
+                Assert.Equal({"new.txt"}, Names(window.ContentList))
             End Sub)
     End Sub
 
@@ -260,7 +245,7 @@ Public Class FolderTests
                     window.cmdNewDocument.PerformClick()
                     Assert.Equal(File.ReadAllBytes(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data", templates(i) & ".dat")), File.ReadAllBytes(root & "/" & name))
                 Next
-                Assert.Equal(6, Names(window).Length)
+                Assert.Equal(6, Names(window.ContentList).Length)
             End Sub)
     End Sub
 
@@ -276,7 +261,7 @@ Public Class FolderTests
                 Dim window As XP_Mod.Folder = main.myFolder1
                 Dim panel As XP_Mod.Properties = window.myProperties
                 main.OpenFolder(root, window)
-                Focus(window, "five.txt")
+                Focus(window.ContentList, "five.txt")
                 window.mnuProperties.PerformClick()
                 Assert.True(panel.Visible)
                 Assert.Equal({"five.txt", "TXT File", root, "5 bytes", "4,096 bytes"}, {panel.lblFileName.Text, panel.lblType.Text, panel.lblLocation.Text, panel.lblSize.Text, panel.lblSizeOnDisk.Text})
@@ -286,7 +271,7 @@ Public Class FolderTests
                 Assert.False(panel.Visible)
                 Assert.True(New FileInfo(root & "/five.txt").IsReadOnly)
 
-                Focus(window, "box")
+                Focus(window.ContentList, "box")
                 window.mnuFileProperties.PerformClick()
                 Assert.Equal("Folder", main.FileToBeOperated)
                 Assert.Equal({"File Folder", "3 bytes", "1 Files, 1 Folders"}, {panel.lblType.Text, panel.lblSize.Text, panel.lblContains.Text})

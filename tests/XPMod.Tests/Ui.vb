@@ -33,15 +33,18 @@ Public Module Ui
         Work.Add(
             Sub()
                 Try
+                    FreshDevice()
                     body()
                 Catch ex As Exception
                     failure = ex
                 Finally
                     Dim forms As Object = XP_Mod.My.MyProject.Forms
+                    Dim leftOver As New List(Of Form)(Application.OpenForms.Cast(Of Form))
                     For Each field As FieldInfo In forms.GetType().GetFields(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
-                        If TypeOf field.GetValue(forms) Is Form Then CType(field.GetValue(forms), Form).Dispose()
+                        If TypeOf field.GetValue(forms) Is Form Then leftOver.Add(field.GetValue(forms))
                     Next
-                    For Each form As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    For Each form As Form In leftOver
+                        StopTimers(form)
                         form.Dispose()
                     Next
                     finished.Set()
@@ -49,6 +52,41 @@ Public Module Ui
             End Sub)
         finished.Wait()
         If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    ''' <summary>
+    ''' The designers make their timers outside any container, so closing a form leaves them
+    ''' running: a trial timer would still fire in a later test.
+    ''' </summary>
+    Public Sub StopTimers(ByVal owner As Control)
+        For Each field As FieldInfo In owner.GetType().GetFields(BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic)
+            If TypeOf field.GetValue(owner) Is Timer Then CType(field.GetValue(owner), Timer).Enabled = False
+        Next
+        For Each child As Control In owner.Controls
+            StopTimers(child)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Puts the device back as the layout script leaves it: no stored settings or icon positions,
+    ''' no desktop shortcuts, an empty log of started programs, full battery, a flat sensor and an
+    ''' unrotated screen.
+    ''' </summary>
+    Private Sub FreshDevice()
+        For Each name As String In XP_Mod.SplashForm.mySettingsPath.GetValueNames()
+            If name <> "InstalledDir" Then XP_Mod.SplashForm.mySettingsPath.DeleteValue(name)
+        Next
+        Using positions As Microsoft.Win32.RegistryKey = XP_Mod.SplashForm.mySettingsPath.OpenSubKey("Desktop", True)
+            For Each name As String In positions.GetValueNames()
+                positions.DeleteValue(name)
+            Next
+        End Using
+        Dim desktop As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Desktop")
+        If Directory.Exists(desktop) Then Directory.Delete(desktop, True)
+        File.Delete(StartsLog)
+        Microsoft.WindowsMobile.Status.SystemState.PowerBatteryStrength = Microsoft.WindowsMobile.Status.BatteryLevel.VeryHigh
+        GSensorSDK.HTCGSensor.Vector = New GSensorSDK.GVector()
+        Microsoft.WindowsCE.Forms.SystemSettings.ScreenOrientation = Microsoft.WindowsCE.Forms.ScreenOrientation.Angle0
     End Sub
 
     ''' <summary>
@@ -93,6 +131,21 @@ Public Module Ui
     Public Sub DoubleTap(ByVal target As Control)
         Raise(target, "OnDoubleClick", EventArgs.Empty)
     End Sub
+
+    Public Sub Focus(ByVal list As ListView, ByVal name As String)
+        Dim item As ListViewItem = list.Items.Cast(Of ListViewItem).First(Function(i) i.Text = name)
+        item.Focused = True
+        item.Selected = True
+    End Sub
+
+    Public Sub Activate(ByVal list As ListView, ByVal name As String)
+        Focus(list, name)
+        Raise(list, "OnItemActivate", EventArgs.Empty)
+    End Sub
+
+    Public Function Names(ByVal list As ListView) As String()
+        Return list.Items.Cast(Of ListViewItem).Select(Function(item) item.Text).ToArray()
+    End Function
 
     Public Sub Tick(ByVal timer As Timer)
         Raise(timer, "OnTick", EventArgs.Empty)
