@@ -43,6 +43,42 @@ Public Class FolderTests
     End Sub
 
     <Fact>
+    Public Sub SideLinksFavoritesHelpTitleBarSidePanelAndKeyboard()
+        Dim root As String = NewFolder()
+        File.WriteAllText(root & "/read.me", "")
+        OnUiThread(
+            Sub()
+                Dim main As XP_Mod.MainForm = StartMainForm()
+                Dim window As XP_Mod.Folder = main.myFolder1
+                main.OpenFolder(root, window)
+                Focus(window.ContentList, "read.me")
+                Assert.Equal({"read.me", "ME File"}, {window.lblName.Text, window.lblType.Text})
+                Raise(window.txtAddress, "OnGotFocus", EventArgs.Empty)
+                Assert.True(main.inpKeyboard.Enabled)
+
+                Tap(window.lblMyDevice)
+                Assert.Equal("\", window.txtAddress.Text)
+                Tap(window.lblStorageCard)
+                Assert.Equal("\Storage Card", window.txtAddress.Text)
+                window.mnuFavoritesGames.PerformClick()
+                Assert.Equal("Games", window.lblTitle.Text)
+                window.mnuFavoritesWMP.PerformClick()
+                AssertStarted("wmplayer.lnk")
+                Assert.Equal({"XP Modification for Pocket PCs v4.0"}, Answering("OK", AddressOf window.mnuHelpAbout.PerformClick))
+
+                Raise(window.PictureNormal, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 290, 5, 0))
+                Raise(window.PictureNormal, "OnClick", EventArgs.Empty)
+                Assert.False(window.Visible)
+                Assert.True(main.myTaskBar.TaskButton1.Visible And main.myDesktop.Visible)
+                Tap(main.myTaskBar.TaskButton1)
+                Raise(window.PictureNormal, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 310, 5, 0))
+                Raise(window.PictureNormal, "OnClick", EventArgs.Empty)
+                Assert.False(window.Visible Or main.myTaskBar.TaskButton1.Visible)
+                Assert.True(main.myDesktop.Visible)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ViewsCommandsSetTheViewAndTheDefaultView()
         OnUiThread(
             Sub()
