@@ -3,11 +3,6 @@
 ''' </summary>
 Public Class MyComputerTests
 
-    Private Shared Sub TapAt(ByVal picture As Control, ByVal x As Integer, ByVal y As Integer)
-        Raise(picture, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
-        Raise(picture, "OnClick", EventArgs.Empty)
-    End Sub
-
     <Fact>
     Public Sub ADriveSelectsOnATapAndOpensOnASecondOne()
         OnUiThread(
@@ -42,12 +37,12 @@ Public Class MyComputerTests
                 main.OpenFolder(NewFolder(), main.Folder1)
                 main.OpenFolder("My Computer", main.Folder1)
                 Assert.Equal("My Computer", main.myTaskBar.TaskTitle2.Text)
-                TapAt(computer.PictureNormal, 290, 5)
+                Tap(computer.PictureNormal, 290, 5)
                 Assert.False(computer.Visible Or main.myFolder1.Visible)
                 Assert.True(main.myDesktop.Visible And main.myTaskBar.TaskButton2.Visible)
                 Tap(main.myTaskBar.TaskButton2)
                 Assert.True(computer.Visible)
-                TapAt(computer.PictureNormal, 310, 5)
+                Tap(computer.PictureNormal, 310, 5)
                 Assert.False(computer.Visible Or main.myTaskBar.TaskButton2.Visible)
                 Assert.True(main.myTaskBar.TaskButton1.Visible)
             End Sub)
@@ -85,7 +80,7 @@ Public Class MyComputerTests
                 Raise(settings.chkStartup, "OnClick", EventArgs.Empty)
                 Assert.False(File.Exists(startup))
 
-                TapAt(settings.BackgroundImage, 310, 5)
+                Tap(settings.BackgroundImage, 310, 5)
                 Assert.False(settings.Visible)
                 Assert.True(main.myDesktop.Visible, "desktop")
             End Sub)

@@ -62,8 +62,7 @@ Public Class TaskBarTests
                 Assert.False(main.myFolder1.Visible)
 
                 Tap(bar.TaskButton2)
-                Raise(main.myFolder2.PictureNormal, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 310, 5, 0))
-                Raise(main.myFolder2.PictureNormal, "OnClick", EventArgs.Empty)
+                Tap(main.myFolder2.PictureNormal, 310, 5)
                 Assert.False(main.myFolder2.Visible Or bar.TaskButton2.Visible)
                 Assert.Equal(bar.TaskButton1.Left + 75, bar.TaskButton3.Left)
             End Sub)
