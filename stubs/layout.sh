@@ -38,7 +38,8 @@ for program in iexplore.exe wmplayer.lnk; do
         cat > "/windows/$program" <<EOF
 #!/bin/sh
 # Stand-in for the device's $program: records each start, with its arguments.
-{ printf '%s' "$program"; for a in "\$@"; do printf ' [%s]' "\$a"; done; echo; } >> /tmp/device-starts.log
+line="$program"; for a in "\$@"; do line="\$line [\$a]"; done
+echo "\$line" >> /tmp/device-starts.log
 EOF
         chmod +x "/windows/$program"
     fi

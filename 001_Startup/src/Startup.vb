@@ -4,8 +4,9 @@ Module Startup
 
     Sub Main()
         Dim scan As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\caltetec\XP Modification for Pocket PCs", False)
-        ' InstalledDir gets a backslash appended, so it should not end with one.
-        Process.Start(CType(scan.GetValue("InstalledDir") + "\XP Modification for Pocket PCs.exe", String), "")
+        ' The program sits in InstalledDir; Path.Combine joins them with the system's separator, which
+        ' also gives the program the right base folder under Mono.
+        Process.Start(IO.Path.Combine(CType(scan.GetValue("InstalledDir"), String), "XP Modification for Pocket PCs.exe"), "")
         scan.Close()
         scan = Nothing
     End Sub

@@ -1,5 +1,5 @@
 ''' <summary>
-''' XPModLoader (L1), run as its own process in a home of its own.
+''' XPModLoader (L1), run as its own process in a home of its own, starting a managed stand-in.
 ''' </summary>
 Public Class LoaderTests
 
@@ -10,7 +10,7 @@ Public Class LoaderTests
         Dim settings As String = home & "/.mono/registry/CurrentUser/software/caltetec/xp modification for pocket pcs"
         Directory.CreateDirectory(settings)
         File.WriteAllText(settings & "/values.xml", "<values><value name=""InstalledDir"" type=""string"">" & installed & "</value></values>")
-        NewProgram(installed & "/XP Modification for Pocket PCs.exe")
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "StandIn.exe"), installed & "/XP Modification for Pocket PCs.exe")
         Dim loader As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "XPModLoader.exe") & """") With {.UseShellExecute = False}
         loader.EnvironmentVariables("HOME") = home
         OnUiThread(
@@ -19,7 +19,7 @@ Public Class LoaderTests
                     run.WaitForExit()
                     Assert.Equal(0, run.ExitCode)
                 End Using
-                AssertStarted("XP Modification for Pocket PCs.exe")
+                AssertStarted("XP Modification for Pocket PCs.exe [" & installed & "/]")
             End Sub)
     End Sub
 

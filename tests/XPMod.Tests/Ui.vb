@@ -203,7 +203,7 @@ Public Module Ui
     ''' Writes a program that, like the device's stand-ins, logs "name [argument] ..." when started.
     ''' </summary>
     Public Function NewProgram(ByVal fileName As String) As String
-        File.WriteAllText(fileName, "#!/bin/sh" & vbLf & "{ printf '%s' '" & Path.GetFileName(fileName) & "'; for a in ""$@""; do printf ' [%s]' ""$a""; done; echo; } >> " & StartsLog & vbLf)
+        File.WriteAllText(fileName, "#!/bin/sh" & vbLf & "line='" & Path.GetFileName(fileName) & "'; for a in ""$@""; do line=""$line [$a]""; done" & vbLf & "echo ""$line"" >> " & StartsLog & vbLf)
         Process.Start("chmod", "+x """ & fileName & """").WaitForExit()
         Return fileName
     End Function
