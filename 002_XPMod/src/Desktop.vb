@@ -175,6 +175,8 @@ Public Class Desktop
     ''' the designer adds last and therefore sits at the back.
     ''' </summary>
     Private Sub ApplicationsIcon_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ApplicationsIcon.MouseMove
+        ' Only a pressed pointer drags: unlike the device's stylus, a mouse also moves unpressed.
+        If e.Button <> MouseButtons.Left Then Return
         If MainForm.mySettings.rdbClassicStyle.Checked And Not mnuLockIcons.Checked Then
             ApplicationsIcon.Left = ApplicationsIcon.Left - (MouseX - e.X)
             ApplicationsIcon.Top = ApplicationsIcon.Top - (MouseY - e.Y)
@@ -187,6 +189,7 @@ Public Class Desktop
     End Sub
 
     Private Sub GamesIcon_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles GamesIcon.MouseMove
+        If e.Button <> MouseButtons.Left Then Return
         If MainForm.mySettings.rdbClassicStyle.Checked And Not mnuLockIcons.Checked Then
             GamesIcon.Left = GamesIcon.Left - (MouseX - e.X)
             GamesIcon.Top = GamesIcon.Top - (MouseY - e.Y)
@@ -199,6 +202,7 @@ Public Class Desktop
     End Sub
 
     Private Sub InternetIcon_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles InternetIcon.MouseMove
+        If e.Button <> MouseButtons.Left Then Return
         If MainForm.mySettings.rdbClassicStyle.Checked And Not mnuLockIcons.Checked Then
             InternetIcon.Left = InternetIcon.Left - (MouseX - e.X)
             InternetIcon.Top = InternetIcon.Top - (MouseY - e.Y)
@@ -211,6 +215,7 @@ Public Class Desktop
     End Sub
 
     Private Sub MyComputerIcon_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyComputerIcon.MouseMove
+        If e.Button <> MouseButtons.Left Then Return
         If MainForm.mySettings.rdbClassicStyle.Checked And Not mnuLockIcons.Checked Then
             MyComputerIcon.Left = MyComputerIcon.Left - (MouseX - e.X)
             MyComputerIcon.Top = MyComputerIcon.Top - (MouseY - e.Y)
@@ -223,6 +228,7 @@ Public Class Desktop
     End Sub
 
     Private Sub MyDocumentsIcon_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyDocumentsIcon.MouseMove
+        If e.Button <> MouseButtons.Left Then Return
         If MainForm.mySettings.rdbClassicStyle.Checked And Not mnuLockIcons.Checked Then
             MyDocumentsIcon.Left = MyDocumentsIcon.Left - (MouseX - e.X)
             MyDocumentsIcon.Top = MyDocumentsIcon.Top - (MouseY - e.Y)
@@ -235,6 +241,7 @@ Public Class Desktop
     End Sub
 
     Private Sub RecycleBinIcon_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles RecycleBinIcon.MouseMove
+        If e.Button <> MouseButtons.Left Then Return
         If MainForm.mySettings.rdbClassicStyle.Checked And Not mnuLockIcons.Checked Then
             RecycleBinIcon.Left = RecycleBinIcon.Left - (MouseX - e.X)
             RecycleBinIcon.Top = RecycleBinIcon.Top - (MouseY - e.Y)

@@ -63,8 +63,9 @@ Public Class DesktopIcon
     End Sub
 
     Private Sub DesktopIcon_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove, ShortcutPicture.MouseMove, lblLabel.MouseMove
-        ' Only a pressed pointer drags: a mouse, unlike the device's stylus, also moves unpressed.
-        If e.Button = MouseButtons.Left And MainForm.mySettings.rdbClassicStyle.Checked And Not MainForm.myDesktop.mnuLockIcons.Checked Then
+        ' Only a pressed pointer drags: unlike the device's stylus, a mouse also moves unpressed.
+        If e.Button <> MouseButtons.Left Then Return
+        If MainForm.mySettings.rdbClassicStyle.Checked And Not MainForm.myDesktop.mnuLockIcons.Checked Then
             Me.Left = Me.Left - (MainForm.myDesktop.MouseX - e.X)
             Me.Top = Me.Top - (MainForm.myDesktop.MouseY - e.Y)
             Me.BringToFront()

@@ -131,6 +131,8 @@ Partial Class Folder
     ''' Drags the name panel by the pointer's shift from the grab point, as Properties does.
     ''' </summary>
     Private Sub pnlNamePathAction_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs) Handles pnlNamePathAction.MouseMove
+        ' Only a pressed pointer drags: unlike the device's stylus, a mouse also moves unpressed.
+        If e.Button <> MouseButtons.Left Then Return
         pnlNamePathAction.Left = pnlNamePathAction.Left - (MouseX - e.X)
         pnlNamePathAction.Top = pnlNamePathAction.Top - (MouseY - e.Y)
     End Sub

@@ -165,6 +165,8 @@ Abra:
     End Sub
 
     Private Sub OpenWithFile_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
+        ' Only a pressed pointer drags: unlike the device's stylus, a mouse also moves unpressed.
+        If e.Button <> MouseButtons.Left Then Return
         ' The panel shifts by the pointer delta so the grab point stays under the stylus. A press
         ' at (10,10) followed by a move to (15,12) adds 5 to Left and 2 to Top.
         Me.Left = Me.Left - (MouseX - e.X)

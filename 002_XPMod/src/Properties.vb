@@ -47,6 +47,8 @@ Public Class Properties
     End Sub
 
     Private Sub PropertiesImage_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PropertiesImage.MouseMove
+        ' Only a pressed pointer drags: unlike the device's stylus, a mouse also moves unpressed.
+        If e.Button <> MouseButtons.Left Then Return
         ' Mouse coordinates are relative to the control, so moving it by the offset keeps the grab
         ' point under the pointer. Grabbing at (10,5) and moving to (14,5) gives difx -4, so Left
         ' grows by 4.

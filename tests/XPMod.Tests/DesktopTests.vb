@@ -74,6 +74,8 @@ Public Class DesktopTests
                 Assert.Equal("120,60", XP_Mod.SplashForm.mySettingsPath.OpenSubKey("Desktop").GetValue("Games"))
                 Drag(games, 500, -500)
                 Assert.Equal(New Point(320 - 41, 0), games.Location)
+                Raise(games, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 40, 40, 0))
+                Assert.Equal(New Point(279, 0), games.Location)
 
                 main = Restart(main)
                 Assert.Equal(New Point(279, 0), main.myDesktop.GamesIcon.Location)

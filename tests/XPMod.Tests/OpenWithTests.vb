@@ -48,7 +48,7 @@ Public Class OpenWithTests
     End Sub
 
     <Fact>
-    Public Sub DotDotGoesUpAndCancelHidesThePanel()
+    Public Sub DotDotGoesUpThePanelDragsWhilePressedAndCancelHidesIt()
         OnUiThread(
             Sub()
                 Dim main As XP_Mod.MainForm = StartMainForm()
@@ -58,6 +58,12 @@ Public Class OpenWithTests
                 Assert.Contains("windows", Names(panel.OpenWithFileContentList))
                 Activate(panel.OpenWithFileContentList, "windows")
                 Assert.Contains("iexplore.exe", Names(panel.OpenWithFileContentList))
+                Dim place As Point = panel.Location
+                Raise(panel, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 40, 40, 0))
+                Assert.Equal(place, panel.Location)
+                Raise(panel, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 10, 10, 0))
+                Raise(panel, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 15, 12, 0))
+                Assert.Equal(place + New Size(5, 2), panel.Location)
                 panel.cmdCancel.PerformClick()
                 Assert.False(panel.Visible)
                 Assert.True(main.myFolder1.Visible)
