@@ -122,7 +122,11 @@ Partial Class Folder
         MouseY = 0
     End Sub
 
-    Private Sub PictureNormal_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles PictureNormal.MouseDown, PictureWide.MouseDown, pnlNamePathAction.MouseDown
+    ''' <summary>
+    ''' Records the press point: on the title bar for its taps, on the menu bar for the menu to
+    ''' show, and on the name panel for dragging it.
+    ''' </summary>
+    Private Sub PictureNormal_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles PictureNormal.MouseDown, PictureWide.MouseDown, MenuBar.MouseDown, pnlNamePathAction.MouseDown
         MouseX = e.X
         MouseY = e.Y
     End Sub
@@ -186,11 +190,6 @@ Partial Class Folder
     ''' Shows the File, Edit, View, Favorites or Help menu under the title that was pressed. The
     ''' titles share the 121-pixel bar as its picture draws them.
     ''' </summary>
-    Private Sub MenuBar_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles MenuBar.MouseDown
-        MouseX = e.X
-        MouseY = e.Y
-    End Sub
-
     Private Sub MenuBar_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuBar.Click
         Dim titleStarts() As Integer = {0, 20, 40, 60, 100}
         Dim menus() As ContextMenu = {FileMenu, EditMenu, ViewMenu, FavoritesMenu, HelpMenu}
