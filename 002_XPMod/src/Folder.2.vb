@@ -180,11 +180,19 @@ Partial Class Folder
             If ContentList.SelectedItems(0).ImageIndex = 0 Then
                 lblType.Text = "File Folder"
             Else
-                lblType.Text = (IO.Path.GetExtension(lblName.Text).TrimStart("."c).ToUpper & " File").Trim
+                lblType.Text = FileType(lblName.Text)
             End If
         End If
         ValidateMenu()
     End Sub
+
+    ''' <summary>
+    ''' A file's type as the side panel and Properties show it: "TXT File", or "File" without an
+    ''' extension.
+    ''' </summary>
+    Private Function FileType(ByVal name As String) As String
+        Return (IO.Path.GetExtension(name).TrimStart("."c).ToUpper & " File").Trim
+    End Function
 
     ''' <summary>
     ''' Shows the File, Edit, View, Favorites or Help menu under the title that was pressed. The
@@ -307,7 +315,7 @@ Partial Class Folder
                 If fileInfo.Name = ContentList.FocusedItem.Text Then item = fileInfo
             Next
             size = CType(item, IO.FileInfo).Length
-            myProperties.lblType.Text = (item.Extension.TrimStart("."c).ToUpper & " File").Trim
+            myProperties.lblType.Text = FileType(item.Name)
             myProperties.lblLocation.Text = CType(item, IO.FileInfo).DirectoryName
             myProperties.lblContains.Text = ""
             My.Forms.MainForm.FileToBeOperated = item.Name
