@@ -44,3 +44,9 @@ EOF
         chmod +x "/windows/$program"
     fi
 done
+
+# The device's sound output: a machine without a sound card gets a silent one, as Mono's sound
+# player never finishes a sound without a device. A sound card or an own ~/.asoundrc is left alone.
+if ! grep -qs '^ *[0-9]' /proc/asound/cards && [ ! -e "$HOME/.asoundrc" ]; then
+    echo 'pcm.!default { type null }' > "$HOME/.asoundrc"
+fi

@@ -8,8 +8,7 @@ runner="$(dotnet nuget locals global-packages -l | sed 's/^[^:]*: *//')xunit.run
 export HOME="$(mktemp -d)"
 stubs/layout.sh
 cd tests/XPMod.Tests/bin/Debug/net48
-# Mono's sound player asks ALSA for a device that Xvfb machines lack; its complaints are dropped.
-MONO_IOMAP=all xvfb-run -a -s "-screen 0 320x240x24" mono "$runner" XPMod.Tests.dll -parallel none -noshadow -nologo -xml "$HOME/results.xml" 2>&1 | grep -v '^ALSA lib' || true
+MONO_IOMAP=all xvfb-run -a -s "-screen 0 320x240x24" mono "$runner" XPMod.Tests.dll -parallel none -noshadow -nologo -xml "$HOME/results.xml" || true
 line=$(sed 's/\xEF\xBB\xBF//g' "$HOME/results.xml" | grep -o '<assembly [^>]*>')
 count() { n=$(echo "$line" | sed -n "s/.* $1=\"\([0-9]*\)\".*/\1/p"); echo "${n:-0}"; }
 passed=$(count passed)

@@ -43,6 +43,12 @@ Partial Class Folder
     Public Sub Paste()
         Source = My.Forms.MainForm.FileAddressToBeOperated
         Destination = txtAddress.Text & "\" & IO.Path.GetFileName(Source)
+        ' An item pasted where it already is would be deleted, and a folder pasted into itself or
+        ' below would nest without end. The paths are compared as the file system gives them.
+        If (IO.Path.GetFullPath(Destination) & IO.Path.DirectorySeparatorChar).StartsWith(IO.Path.GetFullPath(Source) & IO.Path.DirectorySeparatorChar) Then
+            MsgBox("Cannot paste " & IO.Path.GetFileName(Source) & ": the destination is the source itself or lies inside it.", MsgBoxStyle.Exclamation, "Error")
+            Return
+        End If
         Overwrite = False
         If IO.File.Exists(Destination) Or IO.Directory.Exists(Destination) Then
             If MsgBox(IO.Path.GetFileName(Source) & " already exists. Do you want to replace it?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "Confirm Replace") = MsgBoxResult.No Then Return

@@ -46,9 +46,8 @@ Partial Public Class Folder
                         If fileInfo.Name = ContentList.FocusedItem.Text Then
                             Try
                                 ' A file that cannot be started by association lands in the
-                                ' handler below. Shortcuts are followed there, but every failed
-                                ' start still ends with the Open With panel shown, even after the
-                                ' shortcut target was tried.
+                                ' handler below. Shortcuts are followed there; any other file
+                                ' gets the Open With panel.
                                 Process.Start(fileInfo.FullName, "")
                             Catch startEx As Exception
                                 If fileInfo.Name.EndsWith(".lnk", StringComparison.CurrentCultureIgnoreCase) Then
@@ -74,14 +73,15 @@ Partial Public Class Folder
                                             MsgBox("Dead shortcut!", MsgBoxStyle.Exclamation, "Error")
                                         End Try
                                     End Try
+                                Else
+                                    My.Forms.MainForm.FileAddressToBeOperated = fileInfo.FullName
+                                    DisablePaste()
+                                    myOpenWith.MyParent = Me
+                                    myOpenWith.Visible = True
+                                    myOpenWith.Focus()
+                                    myOpenWith.BringToFront()
+                                    myOpenWith.OpenLocation()
                                 End If
-                                My.Forms.MainForm.FileAddressToBeOperated = fileInfo.FullName
-                                DisablePaste()
-                                myOpenWith.MyParent = Me
-                                myOpenWith.Visible = True
-                                myOpenWith.Focus()
-                                myOpenWith.BringToFront()
-                                myOpenWith.OpenLocation()
                             End Try
                             ContentList.FocusedItem.Selected = False
                             ContentList.FocusedItem.Focused = False

@@ -97,6 +97,7 @@ Public Class MainForm
             'Enlarging Folder1
             myFolder1.Width = Screen.PrimaryScreen.Bounds.Width
             myFolder1.PictureNormal.Width = myFolder1.PictureNormal.Width * oldCoordinatesToNewCoordinatesMultiplier
+            myFolder1.ContentList.Left = myFolder1.ContentList.Left * oldCoordinatesToNewCoordinatesMultiplier
             myFolder1.ContentList.Width = Screen.PrimaryScreen.Bounds.Width - myFolder1.ContentList.Left
             myFolder1.ContentList.Columns.Item(0).Width = myFolder1.ContentList.Width - 130
             myFolder1.ContentList.Columns.Item(1).Width = 100
@@ -108,25 +109,20 @@ Public Class MainForm
             myFolder1.GoButton.Left = myFolder1.GoButton.Left * oldCoordinatesToNewCoordinatesMultiplier
             myFolder1.Left = myFolder1.Left * oldCoordinatesToNewCoordinatesMultiplier
             myFolder1.PictureNormal.Left = myFolder1.PictureNormal.Left * oldCoordinatesToNewCoordinatesMultiplier
-            myFolder1.ContentList.Left = myFolder1.ContentList.Left * oldCoordinatesToNewCoordinatesMultiplier
             myFolder1.UpButton.Left = myFolder1.UpButton.Left * oldCoordinatesToNewCoordinatesMultiplier
             myFolder1.ViewButton.Left = myFolder1.ViewButton.Left * oldCoordinatesToNewCoordinatesMultiplier
 
             'enlarging my computer
             myMyComputer.Width = Screen.PrimaryScreen.Bounds.Width
             myMyComputer.PictureNormal.Width = myMyComputer.PictureNormal.Width * oldCoordinatesToNewCoordinatesMultiplier
-            myMyComputer.CIcon.Width = myMyComputer.CIcon.Width * oldCoordinatesToNewCoordinatesMultiplier
-            myMyComputer.DIcon.Width = myMyComputer.DIcon.Width * oldCoordinatesToNewCoordinatesMultiplier
-            myMyComputer.CIcon.Left = myMyComputer.CIcon.Left * oldCoordinatesToNewCoordinatesMultiplier
-            myMyComputer.DIcon.Left = myMyComputer.DIcon.Left * oldCoordinatesToNewCoordinatesMultiplier
-
-            ' These read CIcon and DIcon after they were scaled above, so the selected images end
-            ' up multiplied twice. Moving these lines above the CIcon and DIcon lines changes the
-            ' result.
             myMyComputer.CIconSelected.Width = myMyComputer.CIcon.Width * oldCoordinatesToNewCoordinatesMultiplier
             myMyComputer.DIconSelected.Width = myMyComputer.DIcon.Width * oldCoordinatesToNewCoordinatesMultiplier
             myMyComputer.CIconSelected.Left = myMyComputer.CIcon.Left * oldCoordinatesToNewCoordinatesMultiplier
             myMyComputer.DIconSelected.Left = myMyComputer.DIcon.Left * oldCoordinatesToNewCoordinatesMultiplier
+            myMyComputer.CIcon.Width = myMyComputer.CIcon.Width * oldCoordinatesToNewCoordinatesMultiplier
+            myMyComputer.DIcon.Width = myMyComputer.DIcon.Width * oldCoordinatesToNewCoordinatesMultiplier
+            myMyComputer.CIcon.Left = myMyComputer.CIcon.Left * oldCoordinatesToNewCoordinatesMultiplier
+            myMyComputer.DIcon.Left = myMyComputer.DIcon.Left * oldCoordinatesToNewCoordinatesMultiplier
 
             'enlarging settings
             mySettings.Width = Screen.PrimaryScreen.Bounds.Width
@@ -302,15 +298,15 @@ Public Class MainForm
 
         'manage history
         If Up = False Then
-            If Back = False And WindowName.txtAddress.Text <> "" Then
-                WindowName.History.Add(WindowName.txtAddress.Text)
+            If Back = False And WindowName.OpenedLocation <> "" Then
+                WindowName.History.Add(WindowName.OpenedLocation)
                 WindowName.BackButton.Visible = True
                 If Forward = False Then
                     WindowName.Future.Clear()
                     WindowName.ForwardButton.Visible = False
                 End If
-            ElseIf Back = True And WindowName.txtAddress.Text <> "" Then
-                WindowName.Future.Add(WindowName.txtAddress.Text)
+            ElseIf Back = True And WindowName.OpenedLocation <> "" Then
+                WindowName.Future.Add(WindowName.OpenedLocation)
             End If
         Else
             WindowName.Future.Clear()
@@ -458,6 +454,7 @@ Public Class MainForm
         If PathToBeOpened <> "My Computer" And PathToBeOpened <> "Recycle Bin" Then
 
             WindowName.txtAddress.Text = AddressText
+            WindowName.OpenedLocation = AddressText
 
             'load files and folders (with no icons)
 
@@ -538,7 +535,7 @@ Public Class MainForm
 
                 ' The key is the last four characters, lower-cased. Four-letter extensions such as
                 ' jpeg and docx match without the dot, and three-letter ones match with it.
-                Select Case FileItem.ToString.Substring(FileItem.ToString.Length - 4, 4).ToLower
+                Select Case Strings.Right(FileItem.ToString, 4).ToLower
 
                     Case ".exe"
                         WindowName.ContentList.Items(WindowName.ContentList.Items.Count - 1).ImageIndex = 2
@@ -546,7 +543,7 @@ Public Class MainForm
                         WindowName.ContentList.Items(WindowName.ContentList.Items.Count - 1).ImageIndex = 14
                     ' For two-letter extensions, the character before the dot is prepended. For
                     ' example, "data.db" gives "a.db" both as the key and as this case.
-                    Case ".dll", FileItem.ToString.Substring(FileItem.ToString.Length - 4, 1).ToLower & ".db"
+                    Case ".dll", Strings.Right(FileItem.ToString, 4).Substring(0, 1).ToLower & ".db"
                         WindowName.ContentList.Items(WindowName.ContentList.Items.Count - 1).ImageIndex = 3
                     Case ".bmp", ".jpg", "jpeg", ".png", ".gif"
                         WindowName.ContentList.Items(WindowName.ContentList.Items.Count - 1).ImageIndex = 4
@@ -561,7 +558,7 @@ Public Class MainForm
                         WindowName.ContentList.Items(WindowName.ContentList.Items.Count - 1).ImageIndex = 7
                     Case ".ppt", "pptx", ".pps", "ppsx"
                         WindowName.ContentList.Items(WindowName.ContentList.Items.Count - 1).ImageIndex = 8
-                    Case ".txt", ".log", ".inf", FileItem.ToString.Substring(FileItem.ToString.Length - 4, 1).ToLower & ".vb"
+                    Case ".txt", ".log", ".inf", Strings.Right(FileItem.ToString, 4).Substring(0, 1).ToLower & ".vb"
                         WindowName.ContentList.Items(WindowName.ContentList.Items.Count - 1).ImageIndex = 9
                     Case "html", ".htm", ".mht"
                         WindowName.ContentList.Items(WindowName.ContentList.Items.Count - 1).ImageIndex = 10

@@ -11,40 +11,35 @@ Public Class OpenWithFile
             ' ImageIndex 0 marks folder entries and the ".." entry, as set in OpenLocation; file
             ' entries use 1.
             If Me.OpenWithFileContentList.FocusedItem.ImageIndex = 0 Then
-                For Each theDir As System.IO.DirectoryInfo In theFolders
-                    If Me.OpenWithFileContentList.FocusedItem.Text = ".." Then
-                        Dim ThePath As String = Me.CurrentDirectory
-                        ' Going up from one of these named locations reopens the same value
-                        ' unchanged.
-                        If Not ((ThePath = "My Device") Or (ThePath = "Storage Card") Or (ThePath = "Applications") Or (ThePath = "Games") Or (ThePath = "Recycle Bin") Or (ThePath = "My Documents")) Then
-                            ' Each trim loop cuts back to the last backslash, and the step after
-                            ' it drops that backslash unless only the root "\" is left. For
-                            ' example, "\Windows\Fonts\" becomes "\Windows".
-                            While Not ThePath.Last = Chr(92)
-                                ThePath = ThePath.Substring(0, ThePath.Length - 1)
-                            End While
-                            If Not (ThePath = Chr(92)) Then
-                                ThePath = ThePath.Substring(0, ThePath.Length - 1)
-                            End If
-                            While Not ThePath.Last = Chr(92)
-                                ThePath = ThePath.Substring(0, ThePath.Length - 1)
-                            End While
-                            If Not (ThePath = Chr(92)) Then
-                                ThePath = ThePath.Substring(0, ThePath.Length - 1)
-                            End If
+                ' ".." is looked at before the folder loop, so it also works where there are no
+                ' subfolders.
+                If Me.OpenWithFileContentList.FocusedItem.Text = ".." Then
+                    Dim ThePath As String = Me.CurrentDirectory
+                    ' Going up from one of these named locations reopens the same value
+                    ' unchanged.
+                    If Not ((ThePath = "My Device") Or (ThePath = "Storage Card") Or (ThePath = "Applications") Or (ThePath = "Games") Or (ThePath = "Recycle Bin") Or (ThePath = "My Documents")) Then
+                        ' The trim loop cuts back to the last backslash, and the step after it
+                        ' drops that backslash unless only the root "\" is left. For example,
+                        ' "\Windows\Fonts" becomes "\Windows".
+                        While Not ThePath.Last = Chr(92)
+                            ThePath = ThePath.Substring(0, ThePath.Length - 1)
+                        End While
+                        If Not (ThePath = Chr(92)) Then
+                            ThePath = ThePath.Substring(0, ThePath.Length - 1)
                         End If
-                        Me.OpenLocation(ThePath)
-                        ThePath = Nothing
-                        Exit For
                     End If
-                    ' Entries are matched by their display name against the arrays cached by
-                    ' OpenLocation. When theFolders is empty this loop body never runs, so no
-                    ' folder entry, including "..", is acted on.
-                    If theDir.Name = Me.OpenWithFileContentList.FocusedItem.Text Then
-                        Me.OpenLocation(theDir.FullName)
-                        Exit For
-                    End If
-                Next
+                    Me.OpenLocation(ThePath)
+                    ThePath = Nothing
+                Else
+                    For Each theDir As System.IO.DirectoryInfo In theFolders
+                        ' Entries are matched by their display name against the arrays cached
+                        ' by OpenLocation.
+                        If theDir.Name = Me.OpenWithFileContentList.FocusedItem.Text Then
+                            Me.OpenLocation(theDir.FullName)
+                            Exit For
+                        End If
+                    Next
+                End If
             Else
                 Try
                     For Each theFile As System.IO.FileInfo In theFiles

@@ -10,35 +10,48 @@ Public Class FolderTests
         Directory.CreateDirectory(root & "/a/inner")
         File.WriteAllText(root & "/z.txt", "12345")
         File.WriteAllBytes(root & "/y.exe", New Byte(2047) {})
+        File.WriteAllText(root & "/ab", "")
         OnUiThread(
             Sub()
                 Dim main As XP_Mod.MainForm = StartMainForm()
                 Dim window As XP_Mod.Folder = main.myFolder1
                 main.OpenFolder(root, main.Folder1)
                 Assert.True(window.Visible)
-                Assert.Equal({"a", "b", "y.exe", "z.txt"}, Names(window.ContentList))
-                Assert.Equal({"", "", "2K", "5B"}, window.ContentList.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).ToArray())
-                Assert.Equal({0, 0, 2, 9}, window.ContentList.Items.Cast(Of ListViewItem).Select(Function(i) i.ImageIndex).ToArray())
+                Assert.Equal({"a", "b", "ab", "y.exe", "z.txt"}, Names(window.ContentList))
+                Assert.Equal({"", "", "0K", "2K", "5B"}, window.ContentList.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).ToArray())
+                Assert.Equal({0, 0, 1, 2, 9}, window.ContentList.Items.Cast(Of ListViewItem).Select(Function(i) i.ImageIndex).ToArray())
                 Assert.Equal(Path.GetFileName(root), window.lblTitle.Text)
                 Assert.Equal(Path.GetFileName(root), main.myTaskBar.TaskTitle1.Text)
 
                 Activate(window.ContentList, "a")
                 Assert.Equal({"inner"}, Names(window.ContentList))
                 Tap(window.BackButton)
-                Assert.Equal({"a", "b", "y.exe", "z.txt"}, Names(window.ContentList))
+                Assert.Equal({"a", "b", "ab", "y.exe", "z.txt"}, Names(window.ContentList))
                 Assert.True(window.ForwardButton.Visible)
                 Tap(window.ForwardButton)
                 Assert.Equal({"inner"}, Names(window.ContentList))
                 Assert.False(window.ForwardButton.Visible)
 
                 Tap(window.UpButton)
-                Assert.Equal({"a", "b", "y.exe", "z.txt"}, Names(window.ContentList))
+                Assert.Equal({"a", "b", "ab", "y.exe", "z.txt"}, Names(window.ContentList))
                 Assert.False(window.BackButton.Visible)
 
                 window.txtAddress.Text = root & "/b"
                 Tap(window.GoButton)
                 Assert.Empty(Names(window.ContentList))
                 Assert.Equal("b", window.lblTitle.Text)
+                window.txtAddress.Text = root & "/a/inner"
+                Tap(window.GoButton)
+                Tap(window.BackButton)
+                Assert.Equal("b", window.lblTitle.Text)
+                Tap(window.ForwardButton)
+                Assert.Equal("inner", window.lblTitle.Text)
+
+                window.txtAddress.Text = root & "/nowhere"
+                Assert.Single(Answering("OK", Sub() Tap(window.GoButton)))
+                Tap(window.BackButton)
+                Tap(window.ForwardButton)
+                Assert.Equal("inner", window.lblTitle.Text)
             End Sub)
     End Sub
 
@@ -116,12 +129,15 @@ Public Class FolderTests
                 Assert.True(window.myOpenWith.Visible)
                 Assert.Equal(root & "/note.txt", main.FileAddressToBeOperated)
                 Assert.Contains("iexplore.exe", window.myOpenWith.OpenWithFileContentList.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+                Tap(window.myOpenWith.cmdCancel)
 
                 Assert.Empty(Answering("OK", Sub() Activate(window.ContentList, "folder.lnk")))
                 Assert.Equal({"inside"}, Names(window.ContentList))
+                Assert.False(window.myOpenWith.Visible)
 
                 main.OpenFolder(root, window)
                 Assert.Equal({"Dead shortcut!"}, Answering("OK", Sub() Activate(window.ContentList, "dead.lnk")))
+                Assert.False(window.myOpenWith.Visible)
             End Sub)
     End Sub
 
@@ -161,11 +177,13 @@ Public Class FolderTests
     End Sub
 
     <Fact>
-    Public Sub PasteAsksBeforeReplacingAnExistingName()
+    Public Sub PasteAsksBeforeReplacingAnExistingNameAndRefusesAnItemOntoOrBelowItself()
         Dim source As String = NewFolder()
         Dim target As String = NewFolder()
         File.WriteAllText(source & "/same.txt", "new")
         File.WriteAllText(target & "/same.txt", "old")
+        Directory.CreateDirectory(source & "/f/sub")
+        Dim sourceItems As String() = Directory.GetFileSystemEntries(source, "*", SearchOption.AllDirectories)
         OnUiThread(
             Sub()
                 Dim main As XP_Mod.MainForm = StartMainForm()
@@ -179,6 +197,16 @@ Public Class FolderTests
                 Assert.Single(Answering("Yes", AddressOf main.myFolder1.Paste))
                 PumpUntil(Function() Not main.myFolder1.CopyingDialog.Visible)
                 Assert.Equal("new", File.ReadAllText(target & "/same.txt"))
+
+                main.OpenFolder(source, main.myFolder1)
+                Assert.Equal({"Cannot paste same.txt: the destination is the source itself or lies inside it."}, Answering("OK", AddressOf main.myFolder1.Paste))
+                Focus(main.myFolder1.ContentList, "f")
+                main.myFolder1.mnuCopy.PerformClick()
+                main.OpenFolder(source & "/f/sub", main.myFolder1)
+                Assert.Single(Answering("OK", AddressOf main.myFolder1.Paste))
+                Assert.False(main.myFolder1.CopyingDialog.Visible)
+                Assert.Equal("new", File.ReadAllText(source & "/same.txt"))
+                Assert.Equal(sourceItems, Directory.GetFileSystemEntries(source, "*", SearchOption.AllDirectories))
             End Sub)
     End Sub
 

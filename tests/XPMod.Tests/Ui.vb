@@ -163,9 +163,10 @@ Public Module Ui
                 For Each box As Form In Application.OpenForms
                     If box.GetType().Name = "MessageBoxForm" AndAlso box.Visible Then
                         messages.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(box)))
-                        For Each choice As Control In box.Controls
-                            If choice.Text.Replace("&", "") = button Then CType(choice, Button).PerformClick()
-                        Next
+                        ' A box without the named button is closed with its last one (No, Cancel).
+                        Dim choices As List(Of Button) = box.Controls.OfType(Of Button).ToList()
+                        Dim choice As Button = If(choices.FirstOrDefault(Function(c) c.Text.Replace("&", "") = button), choices.Last())
+                        choice.PerformClick()
                         Exit For
                     End If
                 Next
