@@ -124,7 +124,7 @@ Partial Public Class Folder
                 newAddress = "Recycle Bin"
             Case Else
                 ' The named virtual locations have no parent path and are reopened unchanged.
-                If Not (newAddress = "My Device" Or newAddress = "Storage Card" Or newAddress = "Applications" Or newAddress = "Games" Or newAddress = "Recycle Bin" Or newAddress = "My Documents") Then
+                If Not (newAddress = "My Device" Or newAddress = "Storage Card" Or newAddress = "Applications" Or newAddress = "Games" Or newAddress = "Recycle Bin" Or newAddress = "My Documents" Or newAddress = "My Computer") Then
                     ' Trims back to the last "\" and then drops it, except at the root.
                     ' "\Windows\Fonts" becomes "\Windows", and "\Windows" becomes "\".
                     Do While CStr(newAddress.Last()) <> "\"
@@ -255,29 +255,38 @@ Partial Public Class Folder
 
     Private Sub mnuDelete_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuDelete.Click, mnuFileDelete.Click, lblDelete.Click
         If MsgBox("Are you sure you want to delete this file?" & Environment.NewLine & ContentList.FocusedItem.Text, MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "Delete File") = MsgBoxResult.Yes Then
-            If ContentList.FocusedItem.ImageIndex = 0 Then
-                For Each folderInfo As IO.DirectoryInfo In My.Forms.MainForm.theFolders
-                    If folderInfo.Name = ContentList.FocusedItem.Text Then
-                        ' Attributes are cleared first so read-only, hidden or system entries can
-                        ' be removed.
-                        folderInfo.Attributes = CType(0, IO.FileAttributes)
-                        ' Recursive delete removes the folder with all its contents.
-                        IO.Directory.Delete(folderInfo.FullName, True)
-                        ContentList.Items.Remove(ContentList.FocusedItem)
-                        Return
-                    End If
-                Next
-            Else
-                ' Matches against the list from the last load, not a fresh read of the folder.
-                For Each fileInfo As IO.FileInfo In My.Forms.MainForm.theFiles
-                    If fileInfo.Name = ContentList.FocusedItem.Text Then
-                        fileInfo.Attributes = CType(0, IO.FileAttributes)
-                        IO.File.Delete(fileInfo.FullName)
-                        ContentList.Items.Remove(ContentList.FocusedItem)
-                        Exit For
-                    End If
-                Next
-            End If
+            ' A folder or file that can't be removed, such as one in use, is reported and stays
+            ' listed.
+            Try
+                If ContentList.FocusedItem.ImageIndex = 0 Then
+                    For Each folderInfo As IO.DirectoryInfo In My.Forms.MainForm.theFolders
+                        If folderInfo.Name = ContentList.FocusedItem.Text Then
+                            ' Attributes are cleared first, on the folder and on everything in it,
+                            ' so read-only, hidden or system entries can be removed.
+                            folderInfo.Attributes = CType(0, IO.FileAttributes)
+                            For Each entry As IO.FileSystemInfo In folderInfo.GetFileSystemInfos("*", IO.SearchOption.AllDirectories)
+                                entry.Attributes = CType(0, IO.FileAttributes)
+                            Next
+                            ' Recursive delete removes the folder with all its contents.
+                            IO.Directory.Delete(folderInfo.FullName, True)
+                            ContentList.Items.Remove(ContentList.FocusedItem)
+                            Return
+                        End If
+                    Next
+                Else
+                    ' Matches against the list from the last load, not a fresh read of the folder.
+                    For Each fileInfo As IO.FileInfo In My.Forms.MainForm.theFiles
+                        If fileInfo.Name = ContentList.FocusedItem.Text Then
+                            fileInfo.Attributes = CType(0, IO.FileAttributes)
+                            IO.File.Delete(fileInfo.FullName)
+                            ContentList.Items.Remove(ContentList.FocusedItem)
+                            Exit For
+                        End If
+                    Next
+                End If
+            Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error")
+            End Try
         End If
     End Sub
 

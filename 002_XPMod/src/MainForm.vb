@@ -85,8 +85,7 @@ Public Class MainForm
             myDesktop.RecycleBinIcon.Width = myDesktop.RecycleBinIcon.Width * oldCoordinatesToNewCoordinatesMultiplier
 
             myDesktop.Left = myDesktop.Left * oldCoordinatesToNewCoordinatesMultiplier
-            ' This reads myDesktop.Left after the line above has already scaled it.
-            myDesktop.PictureNormal.Left = myDesktop.Left * oldCoordinatesToNewCoordinatesMultiplier
+            myDesktop.PictureNormal.Left = myDesktop.PictureNormal.Left * oldCoordinatesToNewCoordinatesMultiplier
             myDesktop.ApplicationsIcon.Left = myDesktop.ApplicationsIcon.Left * oldCoordinatesToNewCoordinatesMultiplier
             myDesktop.GamesIcon.Left = myDesktop.GamesIcon.Left * oldCoordinatesToNewCoordinatesMultiplier
             myDesktop.InternetIcon.Left = myDesktop.InternetIcon.Left * oldCoordinatesToNewCoordinatesMultiplier
@@ -126,11 +125,11 @@ Public Class MainForm
 
             'enlarging settings
             mySettings.Width = Screen.PrimaryScreen.Bounds.Width
-            mySettings.SettingsTab.Width = mySettings.Width - mySettings.SettingsTab.Width
+            mySettings.SettingsTab.Left = mySettings.SettingsTab.Left * oldCoordinatesToNewCoordinatesMultiplier
+            mySettings.SettingsTab.Width = mySettings.Width - mySettings.SettingsTab.Left
             mySettings.SettingsTab.TabPages.Item(0).Width = mySettings.Width - mySettings.SettingsTab.TabPages.Item(0).Width
             mySettings.SettingsTab.TabPages.Item(1).Width = mySettings.Width - mySettings.SettingsTab.TabPages.Item(1).Width
             mySettings.SettingsTab.TabPages.Item(2).Width = mySettings.Width - mySettings.SettingsTab.TabPages.Item(2).Width
-            mySettings.SettingsTab.Left = mySettings.SettingsTab.Left * oldCoordinatesToNewCoordinatesMultiplier
             mySettings.BackgroundImage.Width = mySettings.Width
 
             'enlarging Taskabar
@@ -351,7 +350,8 @@ Public Class MainForm
                 myDesktop.Visible = False
             Case "My Documents"
                 ' With the card option, the path is "\" + the card folder name + the device My
-                ' Documents path.
+                ' Documents path. Where no card was ever inserted, its profile key is missing and
+                ' the device My Documents path is used alone.
                 If mySettings.rdbMyDocsMyDevice.Checked = True Then
                     theFolders = New System.IO.DirectoryInfo(SpecialFoldersDictionary.GetValue("My Documents")).GetDirectories()
                     theFiles = New System.IO.DirectoryInfo(SpecialFoldersDictionary.GetValue("My Documents")).GetFiles()
@@ -360,7 +360,7 @@ Public Class MainForm
                     Dim MiniSDDictionary As RegistryKey
                     Dim localItem
                     MiniSDDictionary = Registry.LocalMachine.OpenSubKey("System\StorageManager\Profiles\SDMemory", False)
-                    localItem = "\" + MiniSDDictionary.GetValue("Folder")
+                    localItem = If(MiniSDDictionary Is Nothing, "", "\" + MiniSDDictionary.GetValue("Folder"))
                     theFolders = New System.IO.DirectoryInfo(localItem + SpecialFoldersDictionary.GetValue("My Documents")).GetDirectories()
                     theFiles = New System.IO.DirectoryInfo(localItem + SpecialFoldersDictionary.GetValue("My Documents")).GetFiles()
                     AddressText = localItem + SpecialFoldersDictionary.GetValue("My Documents")

@@ -85,7 +85,7 @@ Public Class OpenWithFile
 Abra:
             End If
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -113,11 +113,12 @@ Abra:
     End Sub
 
     Sub OpenLocation(ByVal FolderName As String)
-        ' Paths read back from the file system may use "/"; ".." trims at the device's "\".
-        CurrentDirectory = FolderName.Replace("/", "\")
         ' These arrays must stay in step with the list, because activation looks names up in them.
         theFolders = New System.IO.DirectoryInfo(FolderName).GetDirectories()
         theFiles = New System.IO.DirectoryInfo(FolderName).GetFiles()
+        ' Set once the folder is listed, so a folder that can't be listed leaves it unchanged.
+        ' Paths read back from the file system may use "/"; ".." trims at the device's "\".
+        CurrentDirectory = FolderName.Replace("/", "\")
         Dim FoldersArray As New ArrayList, FilesArray As New ArrayList
         FoldersArray.Clear()
         FilesArray.Clear()

@@ -18,7 +18,7 @@ Public Class Properties
                 If chbSystem.Checked = True Then NewFolder.Attributes = NewFolder.Attributes + FileAttributes.System
                 NewFolder = Nothing
             Catch ex As Exception
-
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error")
             End Try
         Else
             Try
@@ -30,12 +30,12 @@ Public Class Properties
                 If chbSystem.Checked = True Then NewFile.Attributes = NewFile.Attributes + FileAttributes.System
                 NewFile = Nothing
             Catch ex As Exception
-
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error")
             End Try
         End If
 
-        ' Any failure above still reaches here, so the selection is always cleared and the panel
-        ' hidden.
+        ' Any failure above is shown and still reaches here, so the selection is always cleared
+        ' and the panel hidden.
         MainForm.FileToBeOperated = ""
         MainForm.FileAddressToBeOperated = ""
         CancelButton_Click(Nothing, Nothing)

@@ -26,7 +26,9 @@ Public Class TaskBar
         ' While the bar is pressed the clock is enlarged and raised above the battery icon and
         ' text, which share its area.
         Time.Top = 2
+        Dim replacedFont As System.Drawing.Font = Time.Font
         Time.Font = New System.Drawing.Font("Trebuchet MS", 8.0!, System.Drawing.FontStyle.Regular)
+        replacedFont.Dispose()
         Time.BringToFront()
     End Sub
 
@@ -34,7 +36,9 @@ Public Class TaskBar
         ' This puts the clock back at a third of the bar height. A height of 15 gives Round(4.95)
         ' = 5, matching the layout position.
         Time.Top = Math.Round(Me.Height * 33 / 100)
+        Dim replacedFont As System.Drawing.Font = Time.Font
         Time.Font = New System.Drawing.Font("Trebuchet MS", 4.0!, System.Drawing.FontStyle.Regular)
+        replacedFont.Dispose()
         ' The battery items are raised again so they sit above the restored clock.
         imgBattery.BringToFront()
         BatteryPercentage.BringToFront()

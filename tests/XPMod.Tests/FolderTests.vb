@@ -35,6 +35,10 @@ Public Class FolderTests
                 Tap(window.UpButton)
                 Assert.Equal({"a", "b", "ab", "y.exe", "z.txt"}, Names(window.ContentList))
                 Assert.False(window.BackButton.Visible)
+                window.txtAddress.Text = "My Computer"
+                Tap(window.UpButton)
+                Assert.True(main.myMyComputer.Visible)
+                main.OpenFolder(root, window)
 
                 window.txtAddress.Text = root & "/b"
                 Tap(window.GoButton)
@@ -73,6 +77,13 @@ Public Class FolderTests
                 Assert.Equal("\", window.txtAddress.Text)
                 Tap(window.lblStorageCard)
                 Assert.Equal("\Storage Card", window.txtAddress.Text)
+                Microsoft.Win32.Registry.LocalMachine.DeleteSubKeyTree("System\StorageManager\Profiles\SDMemory")
+                Try
+                    Tap(window.lblMyDocuments)
+                    Assert.Equal("\My Documents", window.txtAddress.Text)
+                Finally
+                    Microsoft.Win32.Registry.LocalMachine.CreateSubKey("System\StorageManager\Profiles\SDMemory").SetValue("Folder", "Storage Card")
+                End Try
                 window.mnuFavoritesGames.PerformClick()
                 Assert.Equal("Games", window.lblTitle.Text)
                 window.mnuFavoritesWMP.PerformClick()
@@ -241,10 +252,12 @@ Public Class FolderTests
     End Sub
 
     <Fact>
-    Public Sub DeleteAsksThenRemovesTheFolderWithItsContents()
+    Public Sub DeleteAsksThenRemovesTheFolderWithItsContentsOrSaysWhyItCannot()
         Dim root As String = NewFolder()
         Directory.CreateDirectory(root & "/full/inner")
         File.WriteAllText(root & "/full/inner/x.txt", "x")
+        Directory.CreateDirectory(root & "/locked")
+        File.WriteAllText(root & "/locked/in.txt", "x")
         OnUiThread(
             Sub()
                 Dim main As XP_Mod.MainForm = StartMainForm()
@@ -254,7 +267,17 @@ Public Class FolderTests
                 Assert.True(Directory.Exists(root & "/full"))
                 Assert.Single(Answering("Yes", AddressOf main.myFolder1.mnuFileDelete.PerformClick))
                 Assert.False(Directory.Exists(root & "/full"))
-                Assert.Empty(Names(main.myFolder1.ContentList))
+                Assert.Equal({"locked"}, Names(main.myFolder1.ContentList))
+
+                ' An immutable file can't be removed, as a file in use on the device.
+                Process.Start("chattr", "+i """ & root & "/locked/in.txt""").WaitForExit()
+                Try
+                    Focus(main.myFolder1.ContentList, "locked")
+                    Assert.Equal(2, Answering("Yes", AddressOf main.myFolder1.mnuFileDelete.PerformClick).Count)
+                    Assert.Equal({"locked"}, Names(main.myFolder1.ContentList))
+                Finally
+                    Process.Start("chattr", "-i """ & root & "/locked/in.txt""").WaitForExit()
+                End Try
             End Sub)
     End Sub
 
@@ -317,6 +340,8 @@ Public Class FolderTests
         File.WriteAllText(root & "/five.txt", "12345")
         Directory.CreateDirectory(root & "/box/in")
         File.WriteAllText(root & "/box/in/a.txt", "abc")
+        File.WriteAllText(root & "/gone.txt", "")
+        Directory.CreateDirectory(root & "/gone")
         OnUiThread(
             Sub()
                 Dim main As XP_Mod.MainForm = StartMainForm()
@@ -332,6 +357,18 @@ Public Class FolderTests
                 Tap(panel.OKButton)
                 Assert.False(panel.Visible)
                 Assert.True(New FileInfo(root & "/five.txt").IsReadOnly)
+                Dim place As Point = panel.Location
+                Raise(panel.PropertiesImage, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 40, 40, 0))
+                Assert.Equal(place, panel.Location)
+
+                ' An item removed while its panel is open can't take the attributes: that is said.
+                For Each gone As String In {root & "/gone.txt", root & "/gone"}
+                    Focus(window.ContentList, Path.GetFileName(gone))
+                    window.mnuProperties.PerformClick()
+                    If File.Exists(gone) Then File.Delete(gone) Else Directory.Delete(gone)
+                    Assert.Single(Answering("OK", Sub() Tap(panel.OKButton)))
+                    Assert.False(panel.Visible)
+                Next
 
                 Focus(window.ContentList, "box")
                 window.mnuFileProperties.PerformClick()
