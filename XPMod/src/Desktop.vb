@@ -46,7 +46,7 @@ Public Class Desktop
     End Sub
 
     Private Sub MyDocumentsIcon_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyDocumentsIcon.DoubleClick
-        MainForm.OpenFolder("My Documents", MainForm.Folder1, False, False, False)
+        MainForm.OpenFolder("My Documents", MainForm.FirstFreeFolder, False, False, False)
     End Sub
 
     Private Sub MyComputerIcon_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyComputerIcon.Click
@@ -66,7 +66,7 @@ Public Class Desktop
     End Sub
 
     Private Sub MyComputerIcon_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyComputerIcon.DoubleClick
-        MainForm.OpenFolder("My Computer", MainForm.Folder1, False, False, False)
+        MainForm.OpenFolder("My Computer", MainForm.FirstFreeFolder, False, False, False)
     End Sub
 
     Private Sub RecycleBinIcon_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RecycleBinIcon.Click
@@ -86,7 +86,7 @@ Public Class Desktop
     End Sub
 
     Private Sub RecycleBinIcon_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles RecycleBinIcon.DoubleClick
-        MainForm.OpenFolder("Recycle Bin", MainForm.Folder1, False, False, False)
+        MainForm.OpenFolder("Recycle Bin", MainForm.FirstFreeFolder, False, False, False)
     End Sub
 
     Private Sub InternetIcon_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles InternetIcon.Click
@@ -130,7 +130,7 @@ Public Class Desktop
     End Sub
 
     Private Sub ApplicationsIcon_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ApplicationsIcon.DoubleClick
-        MainForm.OpenFolder("Applications", MainForm.Folder1, False, False, False)
+        MainForm.OpenFolder("Applications", MainForm.FirstFreeFolder, False, False, False)
     End Sub
 
     Private Sub GamesIcon_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GamesIcon.Click
@@ -150,7 +150,7 @@ Public Class Desktop
     End Sub
 
     Private Sub GamesIcon_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles GamesIcon.DoubleClick
-        MainForm.OpenFolder("Games", MainForm.Folder1, False, False, False)
+        MainForm.OpenFolder("Games", MainForm.FirstFreeFolder, False, False, False)
     End Sub
 
     Private Sub BackgroundImage_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureNormal.Click

@@ -50,7 +50,7 @@ Public Class DesktopIcon
             Process.Start(linkTarget, "")
         Catch linkEx As Exception
             Try
-                MainForm.OpenFolder(linkTarget, MainForm.Folder1, False, False, False)
+                MainForm.OpenFolder(linkTarget, MainForm.FirstFreeFolder, False, False, False)
             Catch folderEx As Exception
                 MsgBox("Dead shortcut!", MsgBoxStyle.Exclamation, "Error")
             End Try

@@ -11,7 +11,7 @@ Public Class MainForm
     Public FileAddressToBeOperated As String = ""
     Public FileToBeOperated As String = ""
     Public FileOperation As String = "Copy"
-    Public Folder1 As Folder
+    Public FirstFreeFolder As Folder
 
     Private Sub MainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
@@ -21,11 +21,11 @@ Public Class MainForm
 
         ShowDesktop()
 
-        Dim HardCodedRatio As Double = Screen.PrimaryScreen.Bounds.Width / Screen.PrimaryScreen.Bounds.Height
+        Dim ScreenRatio As Double = Screen.PrimaryScreen.Bounds.Width / Screen.PrimaryScreen.Bounds.Height
         ' The designer lays everything out for 320x240, a 4:3 screen, so a 4:3 screen skips both
         ' branches and keeps that layout. This branch handles 5:3 screens, for example 400/240 =
         ' 1.666…
-        If HardCodedRatio = 5 / 3 Then
+        If ScreenRatio = 5 / 3 Then
 
             'Enlarging from QVGA to WVGA
             myDesktop.Width = Screen.PrimaryScreen.Bounds.Width
@@ -68,7 +68,7 @@ Public Class MainForm
             myTaskBar.imgBattery.Left = myTaskBar.Width - ((Screen.PrimaryScreen.Bounds.Height / 240) * 34)
             myTaskBar.BatteryPercentage.Left = myTaskBar.Width - ((Screen.PrimaryScreen.Bounds.Height / 240) * 34)
 
-        ElseIf HardCodedRatio <> 4 / 3 Then
+        ElseIf ScreenRatio <> 4 / 3 Then
 
             'Enlarging from QVGA to vga
             Dim oldCoordinatesToNewCoordinatesMultiplier As Integer = ((Screen.PrimaryScreen.Bounds.Width / Screen.PrimaryScreen.Bounds.Height) * (4 / 3)) * (16 / 9)
@@ -173,13 +173,13 @@ Public Class MainForm
         'Check for ext card
         'the following throws an error if registry not set (Mini SD has not been inserted)
         Try
-            Dim sFiles
-            Dim m As RegistryKey
-            m = Registry.LocalMachine.OpenSubKey("System\StorageManager\Profiles\SDMemory", False)
+            Dim CardFolder
+            Dim StorageCardProfile As RegistryKey
+            StorageCardProfile = Registry.LocalMachine.OpenSubKey("System\StorageManager\Profiles\SDMemory", False)
             ' If the key is missing, OpenSubKey returns Nothing and GetValue throws. Both that
             ' case and a missing folder hide the card icons.
-            sFiles = "\" + m.GetValue("Folder")
-            If Not Directory.Exists(sFiles) Then
+            CardFolder = "\" + StorageCardProfile.GetValue("Folder")
+            If Not Directory.Exists(CardFolder) Then
                 myMyComputer.DIconSelected.Visible = False
                 myMyComputer.DIcon.Visible = False
             End If
@@ -189,13 +189,13 @@ Public Class MainForm
         End Try
 
         'Get Windows path from registry
-        Dim WindowsFolder As RegistryKey
-        WindowsFolder = Registry.LocalMachine.OpenSubKey("System\Explorer\Shell Folders", False)
+        Dim ShellFolders As RegistryKey
+        ShellFolders = Registry.LocalMachine.OpenSubKey("System\Explorer\Shell Folders", False)
         ' A missing Shell Folders key or Windows value throws inside this Try. It is treated like
         ' a missing start menu: the icons are hidden and All Programs is disabled.
         Try
-            If Directory.Exists(WindowsFolder.GetValue("Windows") + "\start menu") = True Then
-                If Directory.Exists(WindowsFolder.GetValue("Windows") + "\start menu\programs") = False Then
+            If Directory.Exists(ShellFolders.GetValue("Windows") + "\start menu") = True Then
+                If Directory.Exists(ShellFolders.GetValue("Windows") + "\start menu\programs") = False Then
                     myDesktop.ApplicationsIcon.Visible = False
                     myDesktop.GamesIcon.Visible = False
                 End If
@@ -274,21 +274,21 @@ Public Class MainForm
 
     End Sub
 
-    Public Sub OpenFolder(ByVal PathToBeOpened As String, ByVal WindowName As Folder, Optional ByVal Back As Boolean = False, Optional ByVal Forward As Boolean = False, Optional ByVal Up As Boolean = False)
+    Public Sub OpenFolder(ByVal PathToBeOpened As String, ByVal TargetWindow As Folder, Optional ByVal Back As Boolean = False, Optional ByVal Forward As Boolean = False, Optional ByVal Up As Boolean = False)
 
         ' Paths read back from the file system may use "/"; the address, title and Up work on the
         ' device's "\".
         PathToBeOpened = PathToBeOpened.Replace("/", "\")
 
-        ' Passing the same reference as Folder1 means "use the first window whose taskbar button
-        ' is hidden." With all three buttons shown, nothing is opened.
-        If WindowName Is Folder1 Then
+        ' Passing the same reference as FirstFreeFolder means "use the first window whose taskbar
+        ' button is hidden." With all three buttons shown, nothing is opened.
+        If TargetWindow Is FirstFreeFolder Then
             If myTaskBar.TaskButton1.Visible = False Then
-                WindowName = myFolder1
+                TargetWindow = myFolder1
             ElseIf myTaskBar.TaskButton2.Visible = False Then
-                WindowName = myFolder2
+                TargetWindow = myFolder2
             ElseIf myTaskBar.TaskButton3.Visible = False Then
-                WindowName = myFolder3
+                TargetWindow = myFolder3
             Else
                 MsgBox("Close some minimized items first", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, "Taskbar Full")
                 Exit Sub
@@ -297,36 +297,36 @@ Public Class MainForm
 
         'manage history
         If Up = False Then
-            If Back = False And WindowName.OpenedLocation <> "" Then
-                WindowName.History.Add(WindowName.OpenedLocation)
-                WindowName.BackButton.Visible = True
+            If Back = False And TargetWindow.OpenedLocation <> "" Then
+                TargetWindow.History.Add(TargetWindow.OpenedLocation)
+                TargetWindow.BackButton.Visible = True
                 If Forward = False Then
-                    WindowName.Future.Clear()
-                    WindowName.ForwardButton.Visible = False
+                    TargetWindow.Future.Clear()
+                    TargetWindow.ForwardButton.Visible = False
                 End If
-            ElseIf Back = True And WindowName.OpenedLocation <> "" Then
-                WindowName.Future.Add(WindowName.OpenedLocation)
+            ElseIf Back = True And TargetWindow.OpenedLocation <> "" Then
+                TargetWindow.Future.Add(TargetWindow.OpenedLocation)
             End If
         Else
-            WindowName.Future.Clear()
-            WindowName.ForwardButton.Visible = False
-            WindowName.History.Clear()
-            WindowName.BackButton.Visible = False
+            TargetWindow.Future.Clear()
+            TargetWindow.ForwardButton.Visible = False
+            TargetWindow.History.Clear()
+            TargetWindow.BackButton.Visible = False
         End If
 
         'determine view
         If mySettings.rdbDefaultViewDetails.Checked = True Then
-            WindowName.ContentList.View = View.Details
+            TargetWindow.ContentList.View = View.Details
         ElseIf mySettings.rdbDefaultViewSmall.Checked = True Then
-            WindowName.ContentList.View = View.SmallIcon
+            TargetWindow.ContentList.View = View.SmallIcon
         Else
-            WindowName.ContentList.View = View.LargeIcon
+            TargetWindow.ContentList.View = View.LargeIcon
         End If
 
-        WindowName.ContentList.Items.Clear()
+        TargetWindow.ContentList.Items.Clear()
 
-        Dim MetaContent As New ArrayList
-        Dim LinkOnlyFiles As New ArrayList
+        Dim FileNames As New ArrayList
+        Dim FolderNames As New ArrayList
 
         Dim FileItem As String, FolderItem As String, i As Integer
         Dim AddressText As String
@@ -334,17 +334,17 @@ Public Class MainForm
         Dim SizeList As ArrayList
 
         Dim HiddenItemsList As New ArrayList
-        Dim SpecialFoldersDictionary As RegistryKey
+        Dim ShellFolders As RegistryKey
 
-        SpecialFoldersDictionary = Registry.LocalMachine.OpenSubKey("System\Explorer\Shell Folders", False)
+        ShellFolders = Registry.LocalMachine.OpenSubKey("System\Explorer\Shell Folders", False)
         HiddenItemsList.Add("\")       'My Device
         ' The desktop is hidden for every path, including My Computer and Recycle Bin.
         myDesktop.Visible = False
-        WindowName.Visible = True
+        TargetWindow.Visible = True
         Dim theFile As FileInfo, theFolder As DirectoryInfo
         Select Case PathToBeOpened
             Case "My Computer"
-                WindowName.Visible = False
+                TargetWindow.Visible = False
                 myMyComputer.Visible = True
                 myMyComputer.BringToFront()
                 myDesktop.Visible = False
@@ -353,17 +353,17 @@ Public Class MainForm
                 ' Documents path. Where no card was ever inserted, its profile key is missing and
                 ' the device My Documents path is used alone.
                 If mySettings.rdbMyDocsMyDevice.Checked = True Then
-                    theFolders = New System.IO.DirectoryInfo(SpecialFoldersDictionary.GetValue("My Documents")).GetDirectories()
-                    theFiles = New System.IO.DirectoryInfo(SpecialFoldersDictionary.GetValue("My Documents")).GetFiles()
-                    AddressText = SpecialFoldersDictionary.GetValue("My Documents")
+                    theFolders = New System.IO.DirectoryInfo(ShellFolders.GetValue("My Documents")).GetDirectories()
+                    theFiles = New System.IO.DirectoryInfo(ShellFolders.GetValue("My Documents")).GetFiles()
+                    AddressText = ShellFolders.GetValue("My Documents")
                 Else
-                    Dim MiniSDDictionary As RegistryKey
-                    Dim localItem
-                    MiniSDDictionary = Registry.LocalMachine.OpenSubKey("System\StorageManager\Profiles\SDMemory", False)
-                    localItem = If(MiniSDDictionary Is Nothing, "", "\" + MiniSDDictionary.GetValue("Folder"))
-                    theFolders = New System.IO.DirectoryInfo(localItem + SpecialFoldersDictionary.GetValue("My Documents")).GetDirectories()
-                    theFiles = New System.IO.DirectoryInfo(localItem + SpecialFoldersDictionary.GetValue("My Documents")).GetFiles()
-                    AddressText = localItem + SpecialFoldersDictionary.GetValue("My Documents")
+                    Dim StorageCardProfile As RegistryKey
+                    Dim CardFolder
+                    StorageCardProfile = Registry.LocalMachine.OpenSubKey("System\StorageManager\Profiles\SDMemory", False)
+                    CardFolder = If(StorageCardProfile Is Nothing, "", "\" + StorageCardProfile.GetValue("Folder"))
+                    theFolders = New System.IO.DirectoryInfo(CardFolder + ShellFolders.GetValue("My Documents")).GetDirectories()
+                    theFiles = New System.IO.DirectoryInfo(CardFolder + ShellFolders.GetValue("My Documents")).GetFiles()
+                    AddressText = CardFolder + ShellFolders.GetValue("My Documents")
                 End If
             Case "Recycle Bin"
 
@@ -372,53 +372,53 @@ Public Class MainForm
             Case "Applications", "\windows\start menu"
                 PathToBeOpened = "Applications"
 
-                theFolders = New System.IO.DirectoryInfo(SpecialFoldersDictionary.GetValue("Windows") + "\start menu").GetDirectories()
-                theFolders = New System.IO.DirectoryInfo(SpecialFoldersDictionary.GetValue("Windows") + "\start menu\programs").GetDirectories()
-                theFiles = New System.IO.DirectoryInfo(SpecialFoldersDictionary.GetValue("Windows") + "\start menu").GetFiles()
-                theFiles = New System.IO.DirectoryInfo(SpecialFoldersDictionary.GetValue("Windows") + "\start menu\programs").GetFiles()
+                theFolders = New System.IO.DirectoryInfo(ShellFolders.GetValue("Windows") + "\start menu").GetDirectories()
+                theFolders = New System.IO.DirectoryInfo(ShellFolders.GetValue("Windows") + "\start menu\programs").GetDirectories()
+                theFiles = New System.IO.DirectoryInfo(ShellFolders.GetValue("Windows") + "\start menu").GetFiles()
+                theFiles = New System.IO.DirectoryInfo(ShellFolders.GetValue("Windows") + "\start menu\programs").GetFiles()
 
                 ' These hide the Settings and Programs folders from the Applications listing.
                 HiddenItemsList.Add("Settings")
                 HiddenItemsList.Add("Programs")
 
-                AddressText = SpecialFoldersDictionary.GetValue("Windows") + "\start menu\programs"
+                AddressText = ShellFolders.GetValue("Windows") + "\start menu\programs"
 
             Case "Games"
-                theFolders = New System.IO.DirectoryInfo(SpecialFoldersDictionary.GetValue("Windows") + "\start menu\programs\games").GetDirectories()
-                theFiles = New System.IO.DirectoryInfo(SpecialFoldersDictionary.GetValue("Windows") + "\start menu\programs\games").GetFiles()
+                theFolders = New System.IO.DirectoryInfo(ShellFolders.GetValue("Windows") + "\start menu\programs\games").GetDirectories()
+                theFiles = New System.IO.DirectoryInfo(ShellFolders.GetValue("Windows") + "\start menu\programs\games").GetFiles()
 
-                AddressText = SpecialFoldersDictionary.GetValue("Windows") + "\start menu\programs\games"
+                AddressText = ShellFolders.GetValue("Windows") + "\start menu\programs\games"
 
             Case "My Device", "\"
                 PathToBeOpened = "My Device"
                 theFolders = New System.IO.DirectoryInfo("\").GetDirectories()
                 theFiles = New System.IO.DirectoryInfo("\").GetFiles()
                 Try
-                    Dim MiniSDDictionary As RegistryKey
-                    Dim localItem
-                    MiniSDDictionary = Registry.LocalMachine.OpenSubKey("System\StorageManager\Profiles\SDMemory", False)
-                    localItem = MiniSDDictionary.GetValue("Folder")
+                    Dim StorageCardProfile As RegistryKey
+                    Dim CardFolder
+                    StorageCardProfile = Registry.LocalMachine.OpenSubKey("System\StorageManager\Profiles\SDMemory", False)
+                    CardFolder = StorageCardProfile.GetValue("Folder")
                     ' The card folder name has no leading "\" here, so it matches the root
                     ' directory name and the card is hidden from My Device.
-                    HiddenItemsList.Add(localItem)
+                    HiddenItemsList.Add(CardFolder)
                 Catch ex As Exception
 
                 End Try
                 ' Substring(1) drops the leading backslash. For example, a value of \Windows
                 ' becomes Windows, matching the folder name listed under the root.
-                HiddenItemsList.Add(SpecialFoldersDictionary.GetValue("Windows").ToString.Substring(1))
+                HiddenItemsList.Add(ShellFolders.GetValue("Windows").ToString.Substring(1))
                 AddressText = "\"
 
 
             Case "Storage Card"
                 Try
-                    Dim MiniSDDictionary As RegistryKey
-                    Dim localItem
-                    MiniSDDictionary = Registry.LocalMachine.OpenSubKey("System\StorageManager\Profiles\SDMemory", False)
-                    localItem = "\" + MiniSDDictionary.GetValue("Folder")
-                    theFolders = New System.IO.DirectoryInfo(localItem).GetDirectories()
-                    theFiles = New System.IO.DirectoryInfo(localItem).GetFiles()
-                    AddressText = localItem
+                    Dim StorageCardProfile As RegistryKey
+                    Dim CardFolder
+                    StorageCardProfile = Registry.LocalMachine.OpenSubKey("System\StorageManager\Profiles\SDMemory", False)
+                    CardFolder = "\" + StorageCardProfile.GetValue("Folder")
+                    theFolders = New System.IO.DirectoryInfo(CardFolder).GetDirectories()
+                    theFiles = New System.IO.DirectoryInfo(CardFolder).GetFiles()
+                    AddressText = CardFolder
                 Catch ex As Exception
                     Try
                         ' Cleared entries are Nothing, so the name loop below throws on its first
@@ -435,15 +435,15 @@ Public Class MainForm
 
             ' Opening the Windows folder itself reopens My Device in the same window instead of
             ' listing it.
-            Case SpecialFoldersDictionary.GetValue("Windows")
-                OpenFolder("My Device", WindowName)
+            Case ShellFolders.GetValue("Windows")
+                OpenFolder("My Device", TargetWindow)
                 Exit Sub
             Case Else
 
                 theFolders = New System.IO.DirectoryInfo(PathToBeOpened).GetDirectories()
                 theFiles = New System.IO.DirectoryInfo(PathToBeOpened).GetFiles()
                 For Each theFile In theFiles
-                    WindowName.txtAddress.Text = theFile.DirectoryName
+                    TargetWindow.txtAddress.Text = theFile.DirectoryName
                     Exit For
                 Next
                 AddressText = PathToBeOpened
@@ -453,19 +453,19 @@ Public Class MainForm
         ' are updated for them.
         If PathToBeOpened <> "My Computer" And PathToBeOpened <> "Recycle Bin" Then
 
-            WindowName.txtAddress.Text = AddressText
-            WindowName.OpenedLocation = AddressText
+            TargetWindow.txtAddress.Text = AddressText
+            TargetWindow.OpenedLocation = AddressText
 
             'load files and folders (with no icons)
 
             'folder names
             Try
                 For Each theFolder In theFolders
-                    LinkOnlyFiles.Add(theFolder.Name)
+                    FolderNames.Add(theFolder.Name)
                 Next
                 'file names
                 For Each theFile In theFiles
-                    MetaContent.Add(theFile.Name)
+                    FileNames.Add(theFile.Name)
                 Next
             Catch ex As Exception
 
@@ -474,10 +474,10 @@ Public Class MainForm
             '(remove hidden items start)
             For Each tempitem As String In HiddenItemsList
                 Try
-                    LinkOnlyFiles.Remove(tempitem)
+                    FolderNames.Remove(tempitem)
                 Catch ex As Exception
                     Try
-                        MetaContent.Remove(tempitem)
+                        FileNames.Remove(tempitem)
                     Catch ex2 As Exception
 
                     End Try
@@ -487,16 +487,16 @@ Public Class MainForm
             '(remove hidden items end)
 
             'sort folders and files
-            LinkOnlyFiles.Sort()
-            ' SizeList is built in MetaContent order and read by index i below, so sorting must
+            FolderNames.Sort()
+            ' SizeList is built in FileNames order and read by index i below, so sorting must
             ' happen before the sizes are built.
-            MetaContent.Sort()
+            FileNames.Sort()
 
             'load sizes of files
 
             SizeList = New ArrayList
 
-            For Each FileItem In MetaContent
+            For Each FileItem In FileNames
                 For Each theFile In theFiles
                     If FileItem = theFile.Name Then
 
@@ -518,58 +518,56 @@ Public Class MainForm
             Next
 
             'place folder names
-            For Each FolderItem In LinkOnlyFiles
-                WindowName.ContentList.Items.Add(New ListViewItem(FolderItem.ToString))
-                WindowName.ContentList.Items(WindowName.ContentList.Items.Count - 1).SubItems.Add("")
+            For Each FolderItem In FolderNames
+                TargetWindow.ContentList.Items.Add(New ListViewItem(FolderItem.ToString))
+                TargetWindow.ContentList.Items(TargetWindow.ContentList.Items.Count - 1).SubItems.Add("")
                 ' Image 0 is the folder icon and image 1 is the icon for unknown file types.
-                WindowName.ContentList.Items(WindowName.ContentList.Items.Count - 1).ImageIndex = 0
+                TargetWindow.ContentList.Items(TargetWindow.ContentList.Items.Count - 1).ImageIndex = 0
             Next
 
             'place file names
             i = 0
-            For Each FileItem In MetaContent
-                FolderItem = CType(SizeList(i), String)
-
-                WindowName.ContentList.Items.Add(New ListViewItem(FileItem.ToString))
-                WindowName.ContentList.Items(WindowName.ContentList.Items.Count - 1).SubItems.Add(FolderItem)
+            For Each FileItem In FileNames
+                TargetWindow.ContentList.Items.Add(New ListViewItem(FileItem.ToString))
+                TargetWindow.ContentList.Items(TargetWindow.ContentList.Items.Count - 1).SubItems.Add(CStr(SizeList(i)))
 
                 ' The key is the last four characters, lower-cased. Four-letter extensions such as
                 ' jpeg and docx match without the dot, and three-letter ones match with it.
                 Select Case Strings.Right(FileItem.ToString, 4).ToLower
 
                     Case ".exe"
-                        WindowName.ContentList.Items(WindowName.ContentList.Items.Count - 1).ImageIndex = 2
+                        TargetWindow.ContentList.Items(TargetWindow.ContentList.Items.Count - 1).ImageIndex = 2
                     Case ".lnk"
-                        WindowName.ContentList.Items(WindowName.ContentList.Items.Count - 1).ImageIndex = 14
+                        TargetWindow.ContentList.Items(TargetWindow.ContentList.Items.Count - 1).ImageIndex = 14
                     ' For two-letter extensions, the character before the dot is prepended. For
                     ' example, "data.db" gives "a.db" both as the key and as this case.
                     Case ".dll", Strings.Right(FileItem.ToString, 4).Substring(0, 1).ToLower & ".db"
-                        WindowName.ContentList.Items(WindowName.ContentList.Items.Count - 1).ImageIndex = 3
+                        TargetWindow.ContentList.Items(TargetWindow.ContentList.Items.Count - 1).ImageIndex = 3
                     Case ".bmp", ".jpg", "jpeg", ".png", ".gif"
-                        WindowName.ContentList.Items(WindowName.ContentList.Items.Count - 1).ImageIndex = 4
+                        TargetWindow.ContentList.Items(TargetWindow.ContentList.Items.Count - 1).ImageIndex = 4
                     Case ".mp3", ".mid", ".wav", ".wma"
-                        WindowName.ContentList.Items(WindowName.ContentList.Items.Count - 1).ImageIndex = 5
+                        TargetWindow.ContentList.Items(TargetWindow.ContentList.Items.Count - 1).ImageIndex = 5
                     ' Video shares image 5 with audio.
                     Case ".3gp", ".flv", ".mp4", ".avi", ".vob", ".wmv"
-                        WindowName.ContentList.Items(WindowName.ContentList.Items.Count - 1).ImageIndex = 5
+                        TargetWindow.ContentList.Items(TargetWindow.ContentList.Items.Count - 1).ImageIndex = 5
                     Case ".doc", "docx"
-                        WindowName.ContentList.Items(WindowName.ContentList.Items.Count - 1).ImageIndex = 6
+                        TargetWindow.ContentList.Items(TargetWindow.ContentList.Items.Count - 1).ImageIndex = 6
                     Case ".xls", "xlsx"
-                        WindowName.ContentList.Items(WindowName.ContentList.Items.Count - 1).ImageIndex = 7
+                        TargetWindow.ContentList.Items(TargetWindow.ContentList.Items.Count - 1).ImageIndex = 7
                     Case ".ppt", "pptx", ".pps", "ppsx"
-                        WindowName.ContentList.Items(WindowName.ContentList.Items.Count - 1).ImageIndex = 8
+                        TargetWindow.ContentList.Items(TargetWindow.ContentList.Items.Count - 1).ImageIndex = 8
                     Case ".txt", ".log", ".inf", Strings.Right(FileItem.ToString, 4).Substring(0, 1).ToLower & ".vb"
-                        WindowName.ContentList.Items(WindowName.ContentList.Items.Count - 1).ImageIndex = 9
+                        TargetWindow.ContentList.Items(TargetWindow.ContentList.Items.Count - 1).ImageIndex = 9
                     Case "html", ".htm", ".mht"
-                        WindowName.ContentList.Items(WindowName.ContentList.Items.Count - 1).ImageIndex = 10
+                        TargetWindow.ContentList.Items(TargetWindow.ContentList.Items.Count - 1).ImageIndex = 10
                     Case ".pdf"
-                        WindowName.ContentList.Items(WindowName.ContentList.Items.Count - 1).ImageIndex = 11
+                        TargetWindow.ContentList.Items(TargetWindow.ContentList.Items.Count - 1).ImageIndex = 11
                     Case ".zip", ".rar", ".tar"
-                        WindowName.ContentList.Items(WindowName.ContentList.Items.Count - 1).ImageIndex = 12
+                        TargetWindow.ContentList.Items(TargetWindow.ContentList.Items.Count - 1).ImageIndex = 12
                     Case ".cab"
-                        WindowName.ContentList.Items(WindowName.ContentList.Items.Count - 1).ImageIndex = 13
+                        TargetWindow.ContentList.Items(TargetWindow.ContentList.Items.Count - 1).ImageIndex = 13
                     Case Else
-                        WindowName.ContentList.Items(WindowName.ContentList.Items.Count - 1).ImageIndex = 1
+                        TargetWindow.ContentList.Items(TargetWindow.ContentList.Items.Count - 1).ImageIndex = 1
                 End Select
 
                 i += 1
@@ -588,11 +586,11 @@ Public Class MainForm
             End While
         End If
 
-        WindowName.lblTitle.Text = PathToBeOpened
+        TargetWindow.lblTitle.Text = PathToBeOpened
 
         ' The active window's task button gets image 0 and the darker title colour, and the other
         ' two get image 1 and the lighter colour.
-        If WindowName Is myFolder1 Then
+        If TargetWindow Is myFolder1 Then
             myTaskBar.TaskButton1.Visible = True
             myTaskBar.TaskTitle1.Visible = True
             myTaskBar.TaskButton1.Image = myTaskBar.TaskButtonImages.Images(0)
@@ -610,7 +608,7 @@ Public Class MainForm
             myMyComputer.BringToFront()
             myStartMenu.BringToFront()
             myTaskBar.BringToFront()
-        ElseIf WindowName Is myFolder2 Then
+        ElseIf TargetWindow Is myFolder2 Then
             myTaskBar.TaskButton2.Visible = True
             myTaskBar.TaskTitle2.Visible = True
             myTaskBar.TaskButton1.Image = myTaskBar.TaskButtonImages.Images(1)
@@ -628,7 +626,7 @@ Public Class MainForm
             myMyComputer.BringToFront()
             myStartMenu.BringToFront()
             myTaskBar.BringToFront()
-        ElseIf WindowName Is myFolder3 Then
+        ElseIf TargetWindow Is myFolder3 Then
             myTaskBar.TaskButton3.Visible = True
             myTaskBar.TaskTitle3.Visible = True
             myTaskBar.TaskButton1.Image = myTaskBar.TaskButtonImages.Images(1)
@@ -650,9 +648,9 @@ Public Class MainForm
 
         ' This runs for every path, so My Computer also updates the chosen window's labels and
         ' menu.
-        WindowName.lblName.Text = WindowName.lblTitle.Text
-        WindowName.lblType.Text = "File Folder"
-        WindowName.ValidateMenu()
+        TargetWindow.lblName.Text = TargetWindow.lblTitle.Text
+        TargetWindow.lblType.Text = "File Folder"
+        TargetWindow.ValidateMenu()
 
         'manage taskdock
         myTaskBar.ReLocateButtons()
@@ -700,32 +698,32 @@ Public Class MainForm
             Directory.CreateDirectory(Path.GetDirectoryName(Assembly.GetExecutingAssembly.Location) + "\Desktop")
         End If
         Dim DesktopShortcuts() As FileInfo = New System.IO.DirectoryInfo(Path.GetDirectoryName(Assembly.GetExecutingAssembly.Location) + "\Desktop").GetFiles()
-        Dim tmpobj As DesktopIcon
+        Dim ShortcutIcon As DesktopIcon
         Dim Position As String
         For Each theFile In DesktopShortcuts
-            tmpobj = New DesktopIcon("di" + New Random().Next().ToString())
-            myDesktop.Controls.Add(tmpobj)
+            ShortcutIcon = New DesktopIcon("di" + New Random().Next().ToString())
+            myDesktop.Controls.Add(ShortcutIcon)
             ' The icon label is the file name without its extension, and that label is also the
             ' IconPosition key.
-            tmpobj.Label = theFile.Name.Substring(0, theFile.Name.Length - theFile.Extension.Length)
+            ShortcutIcon.Label = theFile.Name.Substring(0, theFile.Name.Length - theFile.Extension.Length)
             ' An icon without a stored position is placed at the last MouseX, MouseY.
-            Position = myDesktop.IconPosition.GetValue(tmpobj.Label, myDesktop.MouseX.ToString + "," + myDesktop.MouseY.ToString)
+            Position = myDesktop.IconPosition.GetValue(ShortcutIcon.Label, myDesktop.MouseX.ToString + "," + myDesktop.MouseY.ToString)
             ' Trims from the right until the string ends with a comma, which leaves the left
             ' value. For example, "40,120" becomes "40," and then 40.
             While Not Position.EndsWith(",")
                 Position = Position.Substring(0, Position.Length - 1)
             End While
-            tmpobj.Left = Position.Substring(0, Position.Length - 1)
-            Position = myDesktop.IconPosition.GetValue(tmpobj.Label, myDesktop.MouseX.ToString + "," + myDesktop.MouseY.ToString)
+            ShortcutIcon.Left = Position.Substring(0, Position.Length - 1)
+            Position = myDesktop.IconPosition.GetValue(ShortcutIcon.Label, myDesktop.MouseX.ToString + "," + myDesktop.MouseY.ToString)
             ' Trims from the left until the string starts with a comma, which leaves the top
             ' value. For example, "40,120" becomes ",120" and then 120.
             While Not Position.StartsWith(",")
                 Position = Position.Substring(1)
             End While
-            tmpobj.Top = Position.Substring(1)
+            ShortcutIcon.Top = Position.Substring(1)
         Next
         DesktopShortcuts = Nothing
-        tmpobj = Nothing
+        ShortcutIcon = Nothing
         Position = Nothing
     End Sub
 
@@ -736,17 +734,17 @@ Public Class MainForm
     Public Sub RearrangeShortcutsOnDesktop()
         Dim DesktopShortcuts() As FileInfo = New System.IO.DirectoryInfo(Path.GetDirectoryName(Assembly.GetExecutingAssembly.Location) + "\Desktop").GetFiles()
         Dim Position As String
-        For Each tmpobj As DesktopIcon In myDesktop.ShorcutIcons
-            Position = myDesktop.IconPosition.GetValue(tmpobj.Label, myDesktop.MouseX.ToString + "," + myDesktop.MouseY.ToString)
+        For Each ShortcutIcon As DesktopIcon In myDesktop.ShorcutIcons
+            Position = myDesktop.IconPosition.GetValue(ShortcutIcon.Label, myDesktop.MouseX.ToString + "," + myDesktop.MouseY.ToString)
             While Not Position.EndsWith(",")
                 Position = Position.Substring(0, Position.Length - 1)
             End While
-            tmpobj.Left = Position.Substring(0, Position.Length - 1)
-            Position = myDesktop.IconPosition.GetValue(tmpobj.Label, myDesktop.MouseX.ToString + "," + myDesktop.MouseY.ToString)
+            ShortcutIcon.Left = Position.Substring(0, Position.Length - 1)
+            Position = myDesktop.IconPosition.GetValue(ShortcutIcon.Label, myDesktop.MouseX.ToString + "," + myDesktop.MouseY.ToString)
             While Not Position.StartsWith(",")
                 Position = Position.Substring(1)
             End While
-            tmpobj.Top = Position.Substring(1)
+            ShortcutIcon.Top = Position.Substring(1)
         Next
 
         Position = myDesktop.IconPosition.GetValue("MyDocuments", "0,0")

@@ -10,8 +10,8 @@ Public Class StartMenu
     End Sub
 
     Private Sub BackgroundImage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackgroundImage.Click
-        ' All folder entries open into MainForm.Folder1 with the same three False flags.
-        MainForm.OpenFolder("My Computer", MainForm.Folder1, False, False, False)
+        ' All folder entries open into MainForm.FirstFreeFolder with the same three False flags.
+        MainForm.OpenFolder("My Computer", MainForm.FirstFreeFolder, False, False, False)
         Me.Visible = False
         MainForm.myTaskBar.StartButton.Image = MainForm.myTaskBar.StartButtonImages.Images(0)
     End Sub
@@ -58,13 +58,13 @@ Public Class StartMenu
     End Sub
 
     Private Sub MyDocumentsButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyDocumentsButton.Click
-        MainForm.OpenFolder("My Documents", MainForm.Folder1, False, False, False)
+        MainForm.OpenFolder("My Documents", MainForm.FirstFreeFolder, False, False, False)
         MainForm.myStartMenu.Visible = False
         MainForm.myTaskBar.StartButton.Image = MainForm.myTaskBar.StartButtonImages.Images(0)
     End Sub
 
     Private Sub AllProgramsIcon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AllProgramsIcon.Click
-        MainForm.OpenFolder("Applications", MainForm.Folder1, False, False, False)
+        MainForm.OpenFolder("Applications", MainForm.FirstFreeFolder, False, False, False)
         MainForm.myStartMenu.Visible = False
         MainForm.myTaskBar.StartButton.Image = MainForm.myTaskBar.StartButtonImages.Images(0)
     End Sub

@@ -15,7 +15,7 @@ Public Class FolderTests
             Sub()
                 Dim main As XP_Mod.MainForm = StartMainForm()
                 Dim window As XP_Mod.Folder = main.myFolder1
-                main.OpenFolder(root, main.Folder1)
+                main.OpenFolder(root, main.FirstFreeFolder)
                 Assert.True(window.Visible)
                 Assert.Equal({"a", "b", "ab", "y.exe", "z.txt"}, Names(window.ContentList))
                 Assert.Equal({"", "", "0K", "2K", "5B"}, window.ContentList.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).ToArray())

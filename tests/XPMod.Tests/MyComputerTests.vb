@@ -9,7 +9,7 @@ Public Class MyComputerTests
             Sub()
                 Dim main As XP_Mod.MainForm = StartMainForm()
                 Dim computer As XP_Mod.MyComputer = main.myMyComputer
-                main.OpenFolder("My Computer", main.Folder1)
+                main.OpenFolder("My Computer", main.FirstFreeFolder)
                 Assert.True(computer.Visible And computer.DIcon.Visible)
                 Tap(computer.CIcon)
                 Assert.True(computer.Controls.GetChildIndex(computer.CIconSelected) < computer.Controls.GetChildIndex(computer.CIcon))
@@ -34,8 +34,8 @@ Public Class MyComputerTests
             Sub()
                 Dim main As XP_Mod.MainForm = StartMainForm()
                 Dim computer As XP_Mod.MyComputer = main.myMyComputer
-                main.OpenFolder(NewFolder(), main.Folder1)
-                main.OpenFolder("My Computer", main.Folder1)
+                main.OpenFolder(NewFolder(), main.FirstFreeFolder)
+                main.OpenFolder("My Computer", main.FirstFreeFolder)
                 Assert.Equal("My Computer", main.myTaskBar.TaskTitle2.Text)
                 Tap(computer.PictureNormal, 290, 5)
                 Assert.False(computer.Visible Or main.myFolder1.Visible)

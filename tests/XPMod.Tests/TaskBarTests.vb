@@ -49,10 +49,10 @@ Public Class TaskBarTests
                 Assert.Equal(4.0F, bar.Time.Font.Size)
 
                 For Each place As String In {NewFolder(), NewFolder(), NewFolder()}
-                    main.OpenFolder(place, main.Folder1)
+                    main.OpenFolder(place, main.FirstFreeFolder)
                 Next
                 Assert.True(bar.TaskButton1.Visible And bar.TaskButton2.Visible And bar.TaskButton3.Visible)
-                Assert.Equal({"Close some minimized items first"}, Answering("OK", Sub() main.OpenFolder(NewFolder(), main.Folder1)))
+                Assert.Equal({"Close some minimized items first"}, Answering("OK", Sub() main.OpenFolder(NewFolder(), main.FirstFreeFolder)))
 
                 Tap(bar.TaskButton1)
                 Assert.True(main.myFolder1.Visible)
