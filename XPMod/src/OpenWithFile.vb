@@ -21,10 +21,10 @@ Public Class OpenWithFile
                         ' The trim loop cuts back to the last backslash, and the step after it
                         ' drops that backslash unless only the root "\" is left. For example,
                         ' "\Windows\Fonts" becomes "\Windows".
-                        While Not ThePath.Last = Chr(92)
+                        While Not ThePath.Last = "\"c
                             ThePath = ThePath.Substring(0, ThePath.Length - 1)
                         End While
-                        If Not (ThePath = Chr(92)) Then
+                        If Not (ThePath = "\") Then
                             ThePath = ThePath.Substring(0, ThePath.Length - 1)
                         End If
                     End If
@@ -60,29 +60,29 @@ Public Class OpenWithFile
                 If Me.OpenWithFileContentList.FocusedItem.Text = ".." Then
                     Dim ThePath As String = Me.CurrentDirectory
                     If Not ((ThePath = "My Device") Or (ThePath = "Storage Card") Or (ThePath = "Applications") Or (ThePath = "Games") Or (ThePath = "Recycle Bin") Or (ThePath = "My Documents")) Then
-                        While Not ThePath.Last = Chr(92)
+                        While Not ThePath.Last = "\"c
                             ThePath = ThePath.Substring(0, ThePath.Length - 1)
                         End While
-                        If Not (ThePath = Chr(92)) Then
+                        If Not (ThePath = "\") Then
                             ThePath = ThePath.Substring(0, ThePath.Length - 1)
                         End If
-                        While Not ThePath.Last = Chr(92)
+                        While Not ThePath.Last = "\"c
                             ThePath = ThePath.Substring(0, ThePath.Length - 1)
                         End While
-                        If Not (ThePath = Chr(92)) Then
+                        If Not (ThePath = "\") Then
                             ThePath = ThePath.Substring(0, ThePath.Length - 1)
                         End If
                     End If
                     Me.OpenLocation(ThePath)
                     ThePath = Nothing
-                    ' Jumping to Abra skips clearing the file address and hiding the panel, so the
-                    ' panel stays open in the new folder.
-                    GoTo Abra
+                    ' Jumping to KeepPanelOpen skips clearing the file address and hiding the panel,
+                    ' so the panel stays open in the new folder.
+                    GoTo KeepPanelOpen
                 End If
                 ' This is reached after a launch attempt, even a failed one.
                 MainForm.FileAddressToBeOperated = ""
                 Me.Visible = False
-Abra:
+KeepPanelOpen:
             End If
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -134,12 +134,12 @@ Abra:
         ' ".." always comes first, followed by the sorted folders and then the sorted files.
         Me.OpenWithFileContentList.Items.Add(New System.Windows.Forms.ListViewItem(".."))
         Me.OpenWithFileContentList.Items(Me.OpenWithFileContentList.Items.Count - 1).ImageIndex = 0
-        For Each F1 As Object In FoldersArray
-            Me.OpenWithFileContentList.Items.Add(New System.Windows.Forms.ListViewItem(F1.ToString))
+        For Each entryName As Object In FoldersArray
+            Me.OpenWithFileContentList.Items.Add(New System.Windows.Forms.ListViewItem(entryName.ToString))
             Me.OpenWithFileContentList.Items(Me.OpenWithFileContentList.Items.Count - 1).ImageIndex = 0
         Next
-        For Each F1 As Object In FilesArray
-            Me.OpenWithFileContentList.Items.Add(New System.Windows.Forms.ListViewItem(F1.ToString))
+        For Each entryName As Object In FilesArray
+            Me.OpenWithFileContentList.Items.Add(New System.Windows.Forms.ListViewItem(entryName.ToString))
             Me.OpenWithFileContentList.Items(Me.OpenWithFileContentList.Items.Count - 1).ImageIndex = 1
         Next
     End Sub
