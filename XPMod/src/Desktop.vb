@@ -153,7 +153,7 @@ Public Class Desktop
         MainForm.OpenFolder("Games", MainForm.FirstFreeFolder, False, False, False)
     End Sub
 
-    Private Sub BackgroundImage_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureNormal.Click
+    Private Sub PictureNormal_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureNormal.Click
         MainForm.ShowDesktop()
     End Sub
 
@@ -161,7 +161,7 @@ Public Class Desktop
     ''' Clicks on the bare control and on the background picture both go to MainForm.ShowDesktop.
     ''' </summary>
     Private Sub Desktop_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Click
-        BackgroundImage_Click(Nothing, Nothing)
+        PictureNormal_Click(Nothing, Nothing)
     End Sub
 
     Private Sub ApplicationsIcon_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ApplicationsIcon.MouseDown

@@ -8,27 +8,27 @@ Public Class Properties
         ' Any value other than "Folder" is treated as a file path.
         If MainForm.FileToBeOperated = "Folder" Then
             Try
-                Dim NewFolder As New DirectoryInfo(MainForm.FileAddressToBeOperated)
+                Dim TargetFolder As New DirectoryInfo(MainForm.FileAddressToBeOperated)
                 ' Clearing every attribute first makes unchecked boxes remove flags. Adding with +
                 ' then acts as a bitwise Or, since each flag is a separate bit added at most once.
-                NewFolder.Attributes = CType(0, FileAttributes)
-                If chbArchive.Checked = True Then NewFolder.Attributes = NewFolder.Attributes + FileAttributes.Archive
-                If chbHidden.Checked = True Then NewFolder.Attributes = NewFolder.Attributes + FileAttributes.Hidden
-                If chbReadOnly.Checked = True Then NewFolder.Attributes = NewFolder.Attributes + FileAttributes.ReadOnly
-                If chbSystem.Checked = True Then NewFolder.Attributes = NewFolder.Attributes + FileAttributes.System
-                NewFolder = Nothing
+                TargetFolder.Attributes = CType(0, FileAttributes)
+                If chbArchive.Checked = True Then TargetFolder.Attributes = TargetFolder.Attributes + FileAttributes.Archive
+                If chbHidden.Checked = True Then TargetFolder.Attributes = TargetFolder.Attributes + FileAttributes.Hidden
+                If chbReadOnly.Checked = True Then TargetFolder.Attributes = TargetFolder.Attributes + FileAttributes.ReadOnly
+                If chbSystem.Checked = True Then TargetFolder.Attributes = TargetFolder.Attributes + FileAttributes.System
+                TargetFolder = Nothing
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error")
             End Try
         Else
             Try
-                Dim NewFile As New FileInfo(MainForm.FileAddressToBeOperated)
-                NewFile.Attributes = CType(0, FileAttributes)
-                If chbArchive.Checked = True Then NewFile.Attributes = NewFile.Attributes + FileAttributes.Archive
-                If chbHidden.Checked = True Then NewFile.Attributes = NewFile.Attributes + FileAttributes.Hidden
-                If chbReadOnly.Checked = True Then NewFile.Attributes = NewFile.Attributes + FileAttributes.ReadOnly
-                If chbSystem.Checked = True Then NewFile.Attributes = NewFile.Attributes + FileAttributes.System
-                NewFile = Nothing
+                Dim TargetFile As New FileInfo(MainForm.FileAddressToBeOperated)
+                TargetFile.Attributes = CType(0, FileAttributes)
+                If chbArchive.Checked = True Then TargetFile.Attributes = TargetFile.Attributes + FileAttributes.Archive
+                If chbHidden.Checked = True Then TargetFile.Attributes = TargetFile.Attributes + FileAttributes.Hidden
+                If chbReadOnly.Checked = True Then TargetFile.Attributes = TargetFile.Attributes + FileAttributes.ReadOnly
+                If chbSystem.Checked = True Then TargetFile.Attributes = TargetFile.Attributes + FileAttributes.System
+                TargetFile = Nothing
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Error")
             End Try

@@ -3,7 +3,7 @@ Public Class SplashForm
     Public Shared myPreviousScreenOrientation As Integer
     Public Shared mySettingsPath As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\caltetec\XP Modification for Pocket PCs", True)
 
-    Private Sub frmSplash_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub SplashForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         myPreviousScreenOrientation = Microsoft.WindowsCE.Forms.SystemSettings.ScreenOrientation
         Try
             ' Any other value turns to 270; a missing key throws and falls back to 90.

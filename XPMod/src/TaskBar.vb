@@ -207,7 +207,7 @@ Public Class TaskBar
 
 #End Region
     Public Sub ReLocateButtons()
-        Dim UseCase As Integer = 0
+        Dim VisibleButtons As Integer = 0
         Dim TaskButtonWidthMultiplier As Integer = 1
         ' Integer assignment rounds the quotient. A 480-wide 4:3 screen gives 1.5, which becomes
         ' 2; a 240-wide screen that is not 4:3 gives 0.6, which becomes 1.
@@ -216,22 +216,22 @@ Public Class TaskBar
         Else
             TaskButtonWidthMultiplier = Screen.PrimaryScreen.Bounds.Width / 400
         End If
-        ' UseCase holds one decimal digit per button: hundreds for button 3, tens for button 2,
-        ' ones for button 1. For example, only buttons 2 and 3 visible gives 110.
+        ' VisibleButtons holds one decimal digit per button: hundreds for button 3, tens for button
+        ' 2, ones for button 1. For example, only buttons 2 and 3 visible gives 110.
         If TaskButton3.Visible = True Then
-            UseCase += 100
+            VisibleButtons += 100
         End If
         If TaskButton2.Visible = True Then
-            UseCase += 10
+            VisibleButtons += 10
         End If
 
         If TaskButton1.Visible = True Then
-            UseCase += 1
+            VisibleButtons += 1
 
         End If
         ' Visible buttons are packed left from TaskButton1's position, one 75 px step (scaled)
         ' apart. TaskButton1 itself is never moved, so it is the anchor for every case.
-        Select Case UseCase
+        Select Case VisibleButtons
             ' With no buttons, or only button 1, nothing needs moving.
             Case 0
 
@@ -267,7 +267,7 @@ Public Class TaskBar
                 TaskTitle3.Left = Math.Round(TaskTitle1.Left + 75 * TaskButtonWidthMultiplier * 2)
 
         End Select
-        UseCase = 0
+        VisibleButtons = 0
         TaskButtonWidthMultiplier = 0
     End Sub
 
