@@ -5,7 +5,7 @@ Partial Public Class Folder
 
     Public Property OpenedLocation() As String
         Get
-            Return CStr(_Location)
+            Return _Location
         End Get
         Set(ByVal value As String)
             _Location = value
@@ -33,7 +33,7 @@ Partial Public Class Folder
                         Try
                             ' A missing or unplayable sound is ignored so navigation still
                             ' happens.
-                            SplashForm.WindowsSound.SoundLocation = CStr(SplashForm.mySettingsPath.GetValue("InstalledDir") + "\Sounds\Start.bik")
+                            SplashForm.WindowsSound.SoundLocation = SplashForm.mySettingsPath.GetValue("InstalledDir") + "\Sounds\Start.bik"
                             SplashForm.WindowsSound.Play()
                         Catch soundEx As Exception
                         End Try
@@ -98,7 +98,7 @@ Partial Public Class Folder
     Private Sub UpButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles UpButton.Click
         Dim newAddress, cardFolder As String
         Try
-            SplashForm.WindowsSound.SoundLocation = CStr(SplashForm.mySettingsPath.GetValue("InstalledDir") + "\Sounds\Start.bik")
+            SplashForm.WindowsSound.SoundLocation = SplashForm.mySettingsPath.GetValue("InstalledDir") + "\Sounds\Start.bik"
             SplashForm.WindowsSound.Play()
         Catch ex As Exception
         End Try
@@ -109,7 +109,7 @@ Partial Public Class Folder
             ' OpenSubKey returns Nothing when the profile key is absent, so the next line throws
             ' and the default card folder below is used.
             profileKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("System\StorageManager\Profiles\SDMemory", False)
-            cardFolder = CStr("\" + profileKey.GetValue("Folder"))
+            cardFolder = "\" + profileKey.GetValue("Folder")
         Catch ex As Exception
             cardFolder = "\Storage Card"
         End Try
@@ -357,7 +357,7 @@ Partial Public Class Folder
         ' The target folder and the template path under InstalledDir\Data are stored for the
         ' confirm button to use. The suggested name carries the extension matching the template.
         My.Forms.MainForm.FileAddressToBeOperated = txtAddress.Text
-        My.Forms.MainForm.FileToBeOperated = CStr(SplashForm.mySettingsPath.GetValue("InstalledDir") + "\Data\txt.dat")
+        My.Forms.MainForm.FileToBeOperated = SplashForm.mySettingsPath.GetValue("InstalledDir") + "\Data\txt.dat"
         pnlNamePathAction.Visible = True
         cmdRenameOK.Visible = False
         cmdNewDocument.Visible = True
@@ -373,7 +373,7 @@ Partial Public Class Folder
     Private Sub mnuNewDocx_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuNewDocx.Click, mnuFileNewDocx.Click
         My.Forms.MainForm.FileAddressToBeOperated = txtAddress.Text
         ' Same as the text document, with the .docx template.
-        My.Forms.MainForm.FileToBeOperated = CStr(SplashForm.mySettingsPath.GetValue("InstalledDir") + "\Data\docx.dat")
+        My.Forms.MainForm.FileToBeOperated = SplashForm.mySettingsPath.GetValue("InstalledDir") + "\Data\docx.dat"
         pnlNamePathAction.Visible = True
         cmdRenameOK.Visible = False
         cmdNewDocument.Visible = True
@@ -389,7 +389,7 @@ Partial Public Class Folder
     Private Sub mnuNewDoc_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuNewDoc.Click, mnuFileNewDoc.Click
         My.Forms.MainForm.FileAddressToBeOperated = txtAddress.Text
         ' Same pattern, with the .doc template.
-        My.Forms.MainForm.FileToBeOperated = CStr(SplashForm.mySettingsPath.GetValue("InstalledDir") + "\Data\doc.dat")
+        My.Forms.MainForm.FileToBeOperated = SplashForm.mySettingsPath.GetValue("InstalledDir") + "\Data\doc.dat"
         pnlNamePathAction.Visible = True
         cmdRenameOK.Visible = False
         cmdNewDocument.Visible = True
@@ -405,7 +405,7 @@ Partial Public Class Folder
     Private Sub mnuNewXlsx_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuNewXlsx.Click, mnuFileNewXlsx.Click
         My.Forms.MainForm.FileAddressToBeOperated = txtAddress.Text
         ' Same pattern, with the .xlsx template.
-        My.Forms.MainForm.FileToBeOperated = CStr(SplashForm.mySettingsPath.GetValue("InstalledDir") + "\Data\xlsx.dat")
+        My.Forms.MainForm.FileToBeOperated = SplashForm.mySettingsPath.GetValue("InstalledDir") + "\Data\xlsx.dat"
         pnlNamePathAction.Visible = True
         cmdRenameOK.Visible = False
         cmdNewDocument.Visible = True
@@ -421,7 +421,7 @@ Partial Public Class Folder
     Private Sub mnuNewXls_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuNewXls.Click, mnuFileNewXls.Click
         My.Forms.MainForm.FileAddressToBeOperated = txtAddress.Text
         ' Same pattern, with the .xls template.
-        My.Forms.MainForm.FileToBeOperated = CStr(SplashForm.mySettingsPath.GetValue("InstalledDir") + "\Data\xls.dat")
+        My.Forms.MainForm.FileToBeOperated = SplashForm.mySettingsPath.GetValue("InstalledDir") + "\Data\xls.dat"
         pnlNamePathAction.Visible = True
         cmdRenameOK.Visible = False
         cmdNewDocument.Visible = True

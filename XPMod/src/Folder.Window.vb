@@ -148,7 +148,7 @@ Partial Class Folder
     End Sub
 
     Private Sub BackButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BackButton.Click
-        Dim lastAddress As String = CStr(History(History.Count - 1))
+        Dim lastAddress As String = History(History.Count - 1)
         History.RemoveAt(History.Count - 1)
         My.Forms.MainForm.OpenFolder(lastAddress, Me, True, False, False)
         BackButton.Visible = History.Count > 0
@@ -156,7 +156,7 @@ Partial Class Folder
     End Sub
 
     Private Sub ForwardButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ForwardButton.Click
-        Dim nextAddress As String = CStr(Future(Future.Count - 1))
+        Dim nextAddress As String = Future(Future.Count - 1)
         Future.RemoveAt(Future.Count - 1)
         My.Forms.MainForm.OpenFolder(nextAddress, Me, False, True, False)
         ForwardButton.Visible = Future.Count > 0

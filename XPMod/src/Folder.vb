@@ -87,9 +87,8 @@ Partial Public Class Folder
     Public History As New ArrayList, Future As New ArrayList
     ''' <summary>
     ''' The underscore keeps this field apart from the inherited Location property. VB names are
-    ''' case-insensitive, so a field named Location would shadow that property. Typed as Object, so
-    ''' member access on it is late-bound.
+    ''' case-insensitive, so a field named Location would shadow that property.
     ''' </summary>
-    Private _Location As Object
+    Private _Location As String
 
 End Class

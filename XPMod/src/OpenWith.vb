@@ -9,7 +9,7 @@ Public Class OpenWith
     ''' </summary>
     Overloads Sub OpenLocation()
         Dim shellFolders As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("System\Explorer\Shell Folders", False)
-        OpenLocation(CStr(shellFolders.GetValue("Windows")))
+        OpenLocation(shellFolders.GetValue("Windows"))
         shellFolders.Close()
     End Sub
 End Class

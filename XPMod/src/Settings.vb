@@ -206,7 +206,7 @@ Public Class Settings
             ' Scale factor against a 240-pixel-high layout, rounded to a whole number. A height of
             ' 240 gives 1, 480 gives 2, and 320 (1.33) gives 1. Every size and Top below is this
             ' factor times a 240-high value.
-            Dim iconsize As Integer = CType(Screen.PrimaryScreen.Bounds.Height / 240, Integer)
+            Dim iconsize As Integer = Screen.PrimaryScreen.Bounds.Height / 240
             MainForm.myDesktop.ApplicationsIcon.Width = 41 * iconsize
             MainForm.myDesktop.ApplicationsIcon.Height = 29 * iconsize
             MainForm.myDesktop.GamesIcon.Width = 41 * iconsize
@@ -266,7 +266,6 @@ Public Class Settings
 
 
             'Hide shortcut desktop icons
-            Dim i As Integer = 0
             Dim iIcon As DesktopIcon
             For Each iIcon In MainForm.myDesktop.ShorcutIcons
                 iIcon.Visible = False
@@ -275,7 +274,7 @@ Public Class Settings
         Else
             MainForm.myDesktop.PictureNormal.Visible = False
 
-            Dim iconsize As Integer = CType(Screen.PrimaryScreen.Bounds.Height / 240, Integer)
+            Dim iconsize As Integer = Screen.PrimaryScreen.Bounds.Height / 240
             MainForm.myDesktop.ApplicationsIcon.Width = 41 * iconsize
             MainForm.myDesktop.ApplicationsIcon.Height = 35 * iconsize
             MainForm.myDesktop.GamesIcon.Width = 41 * iconsize
@@ -289,8 +288,6 @@ Public Class Settings
             MainForm.myDesktop.RecycleBinIcon.Width = 41 * iconsize
             MainForm.myDesktop.RecycleBinIcon.Height = 35 * iconsize
 
-
-            Dim i As Integer = 0
 
             MainForm.myDesktop.ApplicationsIcon.Image = MainForm.myDesktop.NormalIconClassicImageList.Images(4)
             MainForm.myDesktop.GamesIcon.Image = MainForm.myDesktop.NormalIconClassicImageList.Images(5)
