@@ -1,5 +1,5 @@
 ''' <summary>
-''' The desktop (jobs 3 to 5): its six icons, the classic layout and the shortcut icons.
+''' The desktop: its six icons, the classic layout and the shortcut icons.
 ''' </summary>
 Public Class DesktopTests
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The folder window (jobs 9 and 12 to 16), driven through MainForm.OpenFolder and its handlers.
+''' The folder window, driven through MainForm.OpenFolder and its handlers.
 ''' </summary>
 Public Class FolderTests
 

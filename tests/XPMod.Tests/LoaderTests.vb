@@ -1,5 +1,5 @@
 ''' <summary>
-''' XPModLoader (L1), run as its own process in a home of its own, starting a managed stand-in.
+''' XPModLoader, run as its own process in a home of its own, starting a managed stand-in.
 ''' </summary>
 Public Class LoaderTests
 

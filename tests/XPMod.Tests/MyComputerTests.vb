@@ -1,5 +1,5 @@
 ''' <summary>
-''' My Computer (job 17) and Settings (job 18).
+''' My Computer and Settings.
 ''' </summary>
 Public Class MyComputerTests
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The Open With panel (job 11), as Folder shows it.
+''' The Open With panel, as Folder shows it.
 ''' </summary>
 Public Class OpenWithTests
 

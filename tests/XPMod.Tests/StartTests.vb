@@ -1,5 +1,5 @@
 ''' <summary>
-''' The start (jobs 1 and 2): SplashForm's stages, then MainForm's desktop.
+''' The start: SplashForm's stages, then MainForm's desktop.
 ''' </summary>
 Public Class StartTests
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The start menu, the taskbar and the orientation timer (jobs 6 to 8).
+''' The start menu, the taskbar and the orientation timer.
 ''' </summary>
 Public Class TaskBarTests
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The trial, registration against the licence stand-in, and the Turn Off screen (jobs 19, 20).
+''' The trial, registration against the licence stand-in, and the Turn Off screen.
 ''' </summary>
 Public Class TrialTests
 
